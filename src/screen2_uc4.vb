@@ -1,0 +1,6 @@
+''' <summary>
+''' Shown by frmMain.inettimer while the server cannot be reached.
+''' </summary>
+Public Class screen2_uc4
+
+End Class
