@@ -23,7 +23,7 @@ Module mdlConfig
 
     Public Sub initSettings()
 
-        myRemoteURL = "http://www.brabezo.example"
+        myRemoteURL = My.Settings.RemoteURL
         ' Seeds the connection file with 0 only when missing, keeping any existing value.
         If File.Exists(Application.StartupPath & "\uc.dbg") = False Then
             File.WriteAllText(Application.StartupPath & "\uc.dbg", "0")

@@ -43,6 +43,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.brabezo.example")> _
+        Public ReadOnly Property RemoteURL() As String
+            Get
+                Return CType(Me("RemoteURL"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,125 @@
+Imports System.Net
+Imports System.Reflection
+Imports System.Threading
+Imports Microsoft.Win32
+Imports BrabezoServer
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Mono's WinForms wants one UI thread: every form and control of the program is created and
+''' driven on this one, and the test thread waits on it.
+''' </summary>
+Friend Module Gui
+    Private ui As Control
+
+    Private Sub EnsureStarted()
+        If ui IsNot Nothing Then Return
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                ui = New Control()
+                                ui.CreateControl()
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    Function Run(Of T)(ByVal f As Func(Of T)) As T
+        EnsureStarted()
+        Return CType(ui.Invoke(f), T)
+    End Function
+
+    Sub Run(ByVal a As Action)
+        EnsureStarted()
+        ui.Invoke(a)
+    End Sub
+
+    ''' <summary>Starts an action that may open a modal dialog, without waiting for it.</summary>
+    Sub Post(ByVal a As Action)
+        EnsureStarted()
+        ui.BeginInvoke(a)
+    End Sub
+
+    Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 30) As Boolean
+        Dim until As DateTime = DateTime.Now.AddSeconds(seconds)
+        While DateTime.Now < until
+            If Run(condition) Then Return True
+            Thread.Sleep(100)
+        End While
+        Return False
+    End Function
+
+    ''' <summary>Waits for an open dialog (a message box or a modal form), answers it and returns its text.</summary>
+    Function Answer(Optional ByVal result As DialogResult = DialogResult.OK, Optional ByVal typeName As String = "MessageBoxForm") As String
+        Dim text As String = Nothing
+        Assert.True(WaitFor(Function()
+                                For Each f As Form In Application.OpenForms
+                                    If f.GetType().Name = typeName AndAlso f.Visible Then
+                                        Dim field As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                        text = If(field Is Nothing, f.Text, CStr(field.GetValue(f)))
+                                        f.DialogResult = result
+                                        Return True
+                                    End If
+                                Next
+                                Return False
+                            End Function), "no " & typeName & " opened")
+        Return text
+    End Function
+End Module
+
+''' <summary>The storage stand-in on this machine, the program pointed at it, and a clean start for each test.</summary>
+Friend Module Harness
+    Private server As StorageServer
+    Public DataDir As String
+    Public ServerUrl As String
+
+    Sub Fresh()
+        If server Is Nothing Then
+            DataDir = Path.Combine(Path.GetTempPath(), "brabezo-data-" & Guid.NewGuid().ToString("N"))
+            Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+            probe.Start()
+            Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
+            probe.Stop()
+            server = New StorageServer(port, DataDir)
+            server.Start()
+            ServerUrl = server.Url
+        End If
+        WindowsApplication1.My.MySettings.Default("RemoteURL") = ServerUrl
+        For Each f As String In {"uc.dbg", "lld.dbg"}.Concat(Directory.GetFiles(Application.StartupPath, "syncfile_*.dbg").Select(AddressOf Path.GetFileName))
+            File.Delete(Path.Combine(Application.StartupPath, f))
+        Next
+        Run(Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    f.Hide()
+                Next
+                mdlConfig.memberid = 0
+                mdlConfig.isinternetavailable = True
+                mdlConfig.attemptreconnect = False
+                mdlMD5.isdirectlogin = False
+                WindowsApplication1.My.MyProject.Forms.frmLoad = Nothing
+                WindowsApplication1.My.MyProject.Forms.frmMain = Nothing
+            End Sub)
+    End Sub
+
+    ''' <summary>Shows frmLoad the way the application framework does at start.</summary>
+    Function StartProgram() As frmLoad
+        Return Run(Function()
+                       Dim app As New StartedApp()
+                       Dim main As Form = app.CreateMainForm()
+                       main.Show()
+                       Return CType(main, frmLoad)
+                   End Function)
+    End Function
+
+    Private Class StartedApp
+        Inherits WindowsApplication1.My.MyApplication
+        Function CreateMainForm() As Form
+            OnCreateMainForm()
+            Return MainForm
+        End Function
+    End Class
+End Module
