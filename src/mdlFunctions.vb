@@ -8,7 +8,8 @@ Module mdlFunctions
 
     ''' <summary>
     ''' Returns an empty string when the request fails or the body is empty. Otherwise it returns
-    ''' the whole body, since ReadToEnd consumes the stream on the first pass.
+    ''' the whole body, since ReadToEnd consumes the stream on the first pass. The response is closed
+    ''' so that its connection serves the next request.
     ''' </summary>
     Public Function xHT_getResponseText(ByVal surl As String) As Object
         Dim myHttp As System.Net.HttpWebRequest
@@ -32,6 +33,7 @@ Module mdlFunctions
         While (readStream.Peek >= 0)
             xHT_getResponseText = readStream.ReadToEnd
         End While
+        myResponse.Close()
 
         Return xHT_getResponseText.ToString
     End Function

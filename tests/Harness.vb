@@ -28,14 +28,29 @@ Friend Module Gui
         ready.WaitOne()
     End Sub
 
+    ''' <summary>Runs f on the UI thread; a dialog that it opens unexpectedly is closed and fails the test.</summary>
     Function Run(Of T)(ByVal f As Func(Of T)) As T
         EnsureStarted()
-        Return CType(ui.Invoke(f), T)
+        Dim pending As IAsyncResult = ui.BeginInvoke(f)
+        If Not pending.AsyncWaitHandle.WaitOne(60000) Then
+            Dim shown As New List(Of String)
+            ui.Invoke(Sub()
+                          For Each open As Form In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal).ToList()
+                              Dim field As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                              shown.Add(If(field Is Nothing, open.Text, CStr(field.GetValue(open))))
+                              open.DialogResult = DialogResult.Cancel
+                          Next
+                      End Sub)
+            Throw New TimeoutException("the UI did not return; open dialogs: " & String.Join(" / ", shown))
+        End If
+        Return CType(ui.EndInvoke(pending), T)
     End Function
 
     Sub Run(ByVal a As Action)
-        EnsureStarted()
-        ui.Invoke(a)
+        Run(Function()
+                a()
+                Return True
+            End Function)
     End Sub
 
     ''' <summary>Starts an action that may open a modal dialog, without waiting for it.</summary>
@@ -51,6 +66,20 @@ Friend Module Gui
             Thread.Sleep(100)
         End While
         Return False
+    End Function
+
+    ''' <summary>Raises a control's Click the way a mouse click does.</summary>
+    Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Function OpenForm(ByVal typeName As String) As Form
+        Dim found As Form = Nothing
+        Assert.True(WaitFor(Function()
+                                found = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = typeName AndAlso f.Visible)
+                                Return found IsNot Nothing
+                            End Function), "no " & typeName & " opened")
+        Return found
     End Function
 
     ''' <summary>Waits for an open dialog (a message box or a modal form), answers it and returns its text.</summary>
@@ -77,6 +106,20 @@ Friend Module Harness
     Public DataDir As String
     Public ServerUrl As String
 
+    ''' <summary>The URLs handed to the desktop's opener (xdg-open) since the run began.</summary>
+    Function Opened() As String()
+        Dim log As String = Path.Combine(DataDir, "opened.txt")
+        Return If(File.Exists(log), File.ReadAllLines(log), New String() {})
+    End Function
+
+    ''' <summary>Adds a member to the stand-in's data and returns the id.</summary>
+    Function AddMember(ByVal email As String, ByVal password As String, Optional ByVal allotted As String = "5120") As Long
+        Dim members As String = Path.Combine(DataDir, "members.txt")
+        Dim id As Long = If(File.Exists(members), File.ReadAllLines(members).Count(Function(l) l <> ""), 0) + 1
+        File.AppendAllText(members, id & "|" & email & "|" & mdlMD5.makeMD5Hash(password) & "|First|Last|" & allotted & vbLf)
+        Return id
+    End Function
+
     Sub Fresh()
         If server Is Nothing Then
             DataDir = Path.Combine(Path.GetTempPath(), "brabezo-data-" & Guid.NewGuid().ToString("N"))
@@ -87,6 +130,12 @@ Friend Module Harness
             server = New StorageServer(port, DataDir)
             server.Start()
             ServerUrl = server.Url
+            ' A recording opener first on PATH: Process.Start hands URLs to xdg-open.
+            Dim opener As String = Path.Combine(DataDir, "bin")
+            Directory.CreateDirectory(opener)
+            File.WriteAllText(Path.Combine(opener, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$@"" >> " & Path.Combine(DataDir, "opened.txt") & vbLf)
+            Process.Start("chmod", "+x " & Path.Combine(opener, "xdg-open")).WaitForExit()
+            Environment.SetEnvironmentVariable("PATH", opener & ":" & Environment.GetEnvironmentVariable("PATH"))
         End If
         WindowsApplication1.My.MySettings.Default("RemoteURL") = ServerUrl
         For Each f As String In {"uc.dbg", "lld.dbg"}.Concat(Directory.GetFiles(Application.StartupPath, "syncfile_*.dbg").Select(AddressOf Path.GetFileName))
