@@ -75,6 +75,10 @@ Public Class SyncFolder
     End Sub
 
     Private Sub bgworker_completed(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        ' The comparison has collected what was deleted locally; the server cleans it up.
+        AddHandler deleteworker.DoWork, AddressOf deleteworker_start
+        AddHandler deleteworker.RunWorkerCompleted, AddressOf deleteworker_completed
+        deleteworker.RunWorkerAsync()
     End Sub
 
     Private Sub generateSyncFileList()
@@ -99,14 +103,14 @@ Public Class SyncFolder
         End If
 
         ' Each line is a server path and a size separated by "|". The server prefix is replaced
-        ' with the local folder, and the result is lowercased to match the lowercased local
-        ' entries.
+        ' with the local folder, and the result is lowercased; the comparisons ignore case, so the
+        ' local entries keep their real case.
         Dim tobesplit As Object = File.ReadAllText(Application.StartupPath & "\f_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg").Split(Chr(10))
         For Each item As String In tobesplit
             If Not item = "" Then
                 Dim tobeadded As String = item
                 tobeadded = tobeadded.Replace("../nas/uploads/" & memberid & "/sync/" & uniquefolder & "/" & folname, folpath)
-                tobeadded = tobeadded.Replace("/", "\")
+                tobeadded = tobeadded.Replace("/", Path.DirectorySeparatorChar)
                 lst_web_file.Items.Add(tobeadded.ToLower)
             End If
         Next
@@ -115,7 +119,7 @@ Public Class SyncFolder
         Dim rec As List(Of String) = drc.GetFilesRecursive(folpath)
         For Each item As String In rec
             ' Local entries carry the byte length so sizes can be compared with the server list.
-            lst_local_file.Items.Add((item.ToLower) & "|" & New IO.FileInfo(item).Length)
+            lst_local_file.Items.Add(item & "|" & New IO.FileInfo(item).Length)
         Next
 
 
@@ -125,7 +129,7 @@ Public Class SyncFolder
             If Not item = "" Then
                 Dim tobeadded As String = item
                 tobeadded = tobeadded.Replace("../nas/uploads/" & memberid & "/sync/" & uniquefolder & "/" & folname, folpath)
-                tobeadded = tobeadded.Replace("/", "\")
+                tobeadded = tobeadded.Replace("/", Path.DirectorySeparatorChar)
                 ' The root folder itself is not listed.
                 If tobeadded <> folpath & "|0" Then
                     lst_web_dir.Items.Add(tobeadded.ToLower)
@@ -139,7 +143,7 @@ Public Class SyncFolder
         tobesplit = recursivedirstack.ToArray
         For i As Integer = UBound(tobesplit) - 1 To 0 Step -1
             Dim item As String = tobesplit(i)
-            lst_local_dir.Items.Add(item.ToLower & "|0")
+            lst_local_dir.Items.Add(item & "|0")
         Next
     End Sub
 
@@ -421,9 +425,9 @@ Public Class SyncFolder
             unit = "GB"
         End If
 
-        ' The name is the text after the last backslash of the whole action string, cut to 20
+        ' The name is the text after the last separator of the whole action string, cut to 20
         ' characters to fit the 210-pixel label. The tooltip keeps the full path.
-        tobesplit = Split(cact, "\")
+        tobesplit = Split(cact, Path.DirectorySeparatorChar)
         Dim fnamesplit As String = tobesplit(tobesplit.Length - 1)
         If fnamesplit.Length >= 20 Then
             fnamesplit = fnamesplit.Substring(0, 20)
@@ -488,7 +492,7 @@ Public Class SyncFolder
             filepath = tobesplit(2).ToString
             ' Server paths here have no leading "../", unlike the paths in the cfg lists.
             filepath = filepath.Replace("nas/uploads/" & memberid & "/sync/" & uniquefolder & "/" & folname, folpath)
-            filepath = filepath.Replace("/", "\")
+            filepath = filepath.Replace("/", Path.DirectorySeparatorChar)
             ' Server-supplied paths are applied only when they resolve inside the sync folder.
             If Not isInsideSyncFolder(filepath) Then
 

@@ -75,7 +75,7 @@ Public Class screen2_uc3
     ''' "|" or index 1 fails.
     ''' </summary>
     Private Function getNewSyncName(ByVal dpath As String, ByVal arr As Array)
-        Dim arrsplit As Array = Split(dpath, "\")
+        Dim arrsplit As Array = Split(dpath, Path.DirectorySeparatorChar)
         Dim newname As String = arrsplit(arrsplit.Length - 1)
         Dim basename As String = newname
         Dim newsuffix As Integer = 0
@@ -111,7 +111,7 @@ Public Class screen2_uc3
     ''' </summary>
     Public Function isValidPathToAdd(ByVal dpath As String, ByVal arrfull As Array)
         Dim arrCurrent(0) As Object
-        Dim arrpathtoadd As Array = Split(dpath, "\")
+        Dim arrpathtoadd As Array = Split(dpath, Path.DirectorySeparatorChar)
         Dim pathtoadd As String = ""
         For i = 0 To arrfull.Length - 1
 
@@ -124,14 +124,14 @@ Public Class screen2_uc3
         For i = 1 To arrpathtoadd.Length - 1
             pathtoadd = ""
             For y = 0 To i
-                If pathtoadd <> "" Then
-                    pathtoadd &= "\"
+                If y > 0 Then
+                    pathtoadd &= Path.DirectorySeparatorChar
                 End If
                 pathtoadd &= arrpathtoadd(y)
             Next
 
             For x = 0 To arrCurrent.Length - 1
-                If UCase(arrCurrent(x)) = UCase(pathtoadd) Or UCase(arrCurrent(x)).ToString.IndexOf(UCase(dpath) & "\") <> -1 Then
+                If UCase(arrCurrent(x)) = UCase(pathtoadd) Or UCase(arrCurrent(x)).ToString.IndexOf(UCase(dpath) & Path.DirectorySeparatorChar) <> -1 Then
                     Return False
                 End If
             Next

@@ -141,10 +141,24 @@ Friend Module Harness
         For Each f As String In {"uc.dbg", "lld.dbg"}.Concat(Directory.GetFiles(Application.StartupPath, "syncfile_*.dbg").Select(AddressOf Path.GetFileName))
             File.Delete(Path.Combine(Application.StartupPath, f))
         Next
+        Reset()
+    End Sub
+
+    ''' <summary>The state of a program not started yet: no forms, no sync folders, no member.</summary>
+    Sub Reset()
         Run(Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                     f.Hide()
                 Next
+                For Each folder As SyncFolder In If(mdlConfig.syncfol, New SyncFolder() {})
+                    StopSync(folder)
+                Next
+                mdlConfig.syncfol = Nothing
+                mdlConfig.count_index = 0
+                mdlConfig.totalsizealloted = 5120
+                mdlConfig.totalsizeconsumed = 0
+                mdlConfig.totalsizeunit = "MB"
+                mdlConfig.appexitmode = ""
                 mdlConfig.memberid = 0
                 mdlConfig.isinternetavailable = True
                 mdlConfig.attemptreconnect = False
@@ -153,6 +167,54 @@ Friend Module Harness
                 WindowsApplication1.My.MyProject.Forms.frmMain = Nothing
             End Sub)
     End Sub
+
+    ''' <summary>A SyncFolder's private part, such as its timers, watcher or display panel.</summary>
+    Function Part(ByVal folder As SyncFolder, ByVal name As String) As Object
+        Return GetType(SyncFolder).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(folder)
+    End Function
+
+    Private Sub StopSync(ByVal folder As SyncFolder)
+        If folder Is Nothing Then Return
+        CType(Part(folder, "tmrupload"), Windows.Forms.Timer).Enabled = False
+        CType(Part(folder, "tmrdownload"), Windows.Forms.Timer).Enabled = False
+        Try
+            CType(Part(folder, "fsw"), FileSystemWatcher).EnableRaisingEvents = False
+        Catch ex As ObjectDisposedException
+        End Try
+    End Sub
+
+    ''' <summary>Logs a new member in through the login screen and returns the main window.</summary>
+    Function Login(Optional ByVal allotted As String = "5120") As frmMain
+        Fresh()
+        Dim email As String = Guid.NewGuid().ToString("N").Substring(0, 8) & "@example.com"
+        AddMember(email, "pw", allotted)
+        Dim load As frmLoad = StartProgram()
+        Run(Sub()
+                load.uc3.screen1_uc3_username.Text = email
+                load.uc3.screen1_uc3_password.Text = "pw"
+                Click(load.uc3.screen1_uc3_loginbutton)
+            End Sub)
+        Dim main As frmMain = Run(Function() WindowsApplication1.My.MyProject.Forms.frmMain)
+        Assert.True(Run(Function() main.Visible))
+        Return main
+    End Function
+
+    ''' <summary>The member's stored copy of a sync folder on the stand-in.</summary>
+    Function Stored(ByVal name As String) As String
+        Return Path.Combine(DataDir, "nas", "uploads", CStr(mdlConfig.memberid), "sync", mdlConfig.uniquefolder, name)
+    End Function
+
+    ''' <summary>A new local folder, with the files given as relative path and content.</summary>
+    Function LocalFolder(ByVal name As String, ParamArray ByVal files As String()) As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "brabezo-local-" & Guid.NewGuid().ToString("N"), name)
+        Directory.CreateDirectory(folder)
+        For i As Integer = 0 To files.Length - 1 Step 2
+            Dim target As String = Path.Combine(folder, files(i))
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.WriteAllText(target, files(i + 1))
+        Next
+        Return folder
+    End Function
 
     ''' <summary>Shows frmLoad the way the application framework does at start.</summary>
     Function StartProgram() As frmLoad
@@ -164,8 +226,18 @@ Friend Module Harness
                    End Function)
     End Function
 
+    ''' <summary>What the framework does in the running program when the program is started again with args.</summary>
+    Sub SecondStart(ParamArray ByVal args As String())
+        Dim app As New StartedApp()
+        app.NextInstance(args)
+    End Sub
+
     Private Class StartedApp
         Inherits WindowsApplication1.My.MyApplication
+        Sub NextInstance(ByVal args As String())
+            OnStartupNextInstance(New ApplicationServices.StartupNextInstanceEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(args), True))
+        End Sub
+
         Function CreateMainForm() As Form
             OnCreateMainForm()
             Return MainForm

@@ -219,11 +219,25 @@ Public Class StorageServer
         Return Path.Combine(dataDir, "vb", "lists", kind & q("memberid") & "_" & q("uniquefolder") & "_" & q("displaysyncname") & ".cfg")
     End Function
 
-    ''' <summary>The part of a local path after localpath ("\" sent as "|"), matched without regard to case.</summary>
-    Private Shared Function Relative(ByVal q As Specialized.NameValueCollection, ByVal localFile As String) As String
+    ''' <summary>
+    ''' The part of a local path after localpath ("\" sent as "|"), matched without regard to case:
+    ''' each part names the stored entry that differs from it only in case, where there is one.
+    ''' </summary>
+    Private Function Relative(ByVal q As Specialized.NameValueCollection, ByVal localFile As String) As String
         Dim localRoot As String = q("localpath")
         If Not localFile.StartsWith(localRoot, StringComparison.OrdinalIgnoreCase) Then Throw New ArgumentException("outside the sync folder: " & localFile)
-        Return localFile.Substring(localRoot.Length).Replace("|"c, "/"c).Trim("/"c)
+        Dim folder As String = SyncRoot(q)
+        Dim parts As New List(Of String)
+        For Each sent As String In localFile.Substring(localRoot.Length).Replace("|"c, "/"c).Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim part As String = sent
+            Dim exact As String = Path.Combine(folder, sent)
+            If Directory.Exists(folder) AndAlso Not File.Exists(exact) AndAlso Not Directory.Exists(exact) Then
+                part = If(Directory.GetFileSystemEntries(folder).Select(AddressOf Path.GetFileName).FirstOrDefault(Function(n) String.Equals(n, sent, StringComparison.OrdinalIgnoreCase)), sent)
+            End If
+            parts.Add(part)
+            folder = Path.Combine(folder, part)
+        Next
+        Return String.Join("/", parts)
     End Function
 
     Private Shared Function Scan(ByVal root As String) As Dictionary(Of String, Boolean)
