@@ -78,7 +78,7 @@ Module mdlFunctions
             sizegetstring = xHT_getResponseText(myRemoteURL & "/vb/v-" & currentversion & "/sizegetter.php?memberid=" & memberid & "&rnd=" & Rnd(99999))
             Dim sizegetarr As Array = Split(sizegetstring, "|")
             totalsizealloted = sizegetarr(1)
-            totalsizeconsumed = Math.Round(sizegetarr(2), 2)
+            totalsizeconsumed = Math.Round(CDbl(sizegetarr(2)), 2)
             ' Above 5120, both figures are shown in GB. For example, 10240 becomes 10 and 2560.5
             ' becomes 2.5.
             If totalsizealloted > 5120 Then

@@ -40,4 +40,100 @@ Public Class SyncTests
         Assert.Equal(2, Gui.Run(Function() again.uc3.Panel2.Controls.Count))
         Assert.Equal(2, mdlConfig.syncfol.Length)
     End Sub
+
+    <Fact>
+    Public Sub J11_sync_up_at_start_and_live_then_chunks_a_big_file()
+        Dim main As frmMain = Harness.Login()
+        Dim docs As String = Harness.LocalFolder("Docs", "Same.txt", "BBBB", "New.txt", "new", "Sub/Deep.txt", "deep", "Old.txt", "old")
+        ' The server already holds Same.txt (same size), and Gone.txt, which was deleted here.
+        Dim stored As String = Harness.Stored("Docs")
+        Directory.CreateDirectory(stored)
+        File.WriteAllText(Path.Combine(stored, "Same.txt"), "AAAA")
+        File.WriteAllText(Path.Combine(stored, "Gone.txt"), "gone")
+        Gui.Run(Sub() main.uc3.checkAndAddFolder(docs))
+        Dim storedFile = Function(rel As String) Path.Combine(stored, rel)
+        Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Sub/Deep.txt")) And File.Exists(storedFile("New.txt")) And Not File.Exists(storedFile("Gone.txt"))))
+        Assert.Equal("AAAA", File.ReadAllText(storedFile("Same.txt")))
+        Dim folder As SyncFolder = mdlConfig.syncfol(0)
+        Assert.True(Gui.WaitFor(Function() Not CType(Harness.Part(folder, "displaypanel_label_remaining"), Label).Visible))
+
+        ' Live changes: created, changed, renamed, deleted.
+        File.WriteAllText(Path.Combine(docs, "Live.txt"), "live")
+        Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Live.txt"))))
+        File.WriteAllText(Path.Combine(docs, "New.txt"), "changed")
+        Assert.True(Gui.WaitFor(Function() File.ReadAllText(storedFile("New.txt")) = "changed"))
+        File.Move(Path.Combine(docs, "Old.txt"), Path.Combine(docs, "Renamed.txt"))
+        Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Renamed.txt")) And Not File.Exists(storedFile("Old.txt"))))
+        Directory.Delete(Path.Combine(docs, "Sub"), True)
+        Assert.True(Gui.WaitFor(Function() Not Directory.Exists(storedFile("Sub"))))
+
+        ' A big file goes up in 8 MiB chunks: First, Middle and Last here.
+        Dim big As String = Path.Combine(Path.GetDirectoryName(docs), "big.bin")
+        Dim data(20 * 1048576 - 1) As Byte
+        Call New Random(7).NextBytes(data)
+        File.WriteAllBytes(big, data)
+        Gui.Run(Sub()
+                    folder.initBigUpload()
+                    folder.uploadBigFile(Harness.ServerUrl & "/vb/v-1.2.3/uploader_big.php?filepath=" & Path.Combine(docs, "Big.bin") & "&memberid=" & mdlConfig.memberid & "&localpath=" & docs & "&uniquefolder=" & mdlConfig.uniquefolder & "&displaysyncname=Docs", big)
+                End Sub)
+        Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Big.bin"))))
+        Assert.Equal(data, File.ReadAllBytes(storedFile("Big.bin")))
+    End Sub
+
+    <Fact>
+    Public Sub J12_sync_down_applies_the_servers_changes_inside_the_folder_only()
+        Dim main As frmMain = Harness.Login()
+        Dim docs As String = Harness.LocalFolder("Docs", "Keep.txt", "k")
+        Gui.Run(Sub() main.uc3.checkAndAddFolder(docs))
+        Dim stored As String = Harness.Stored("Docs")
+        Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(stored, "Keep.txt"))))
+
+        ' Another device places a folder with a file, and removes Keep.txt.
+        Directory.CreateDirectory(Path.Combine(stored, "Web"))
+        File.WriteAllText(Path.Combine(stored, "Web", "FromWeb.txt"), "web")
+        File.Delete(Path.Combine(stored, "Keep.txt"))
+        Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(docs, "Web", "FromWeb.txt")) And Not File.Exists(Path.Combine(docs, "Keep.txt")), 45))
+        Assert.Equal("web", File.ReadAllText(Path.Combine(docs, "Web", "FromWeb.txt")))
+
+        ' An action whose path leads out of the sync folder is not applied.
+        Dim receive As Reflection.MethodInfo = GetType(SyncFolder).GetMethod("receiveActionFromServer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim prefix As String = "nas/uploads/" & mdlConfig.memberid & "/sync/" & mdlConfig.uniquefolder & "/Docs"
+        receive.Invoke(mdlConfig.syncfol(0), {"Added|Dir|" & prefix & "/../Escaped|0"})
+        Assert.False(Directory.Exists(Path.Combine(Path.GetDirectoryName(docs), "Escaped")))
+    End Sub
+
+    <Fact>
+    Public Sub J13_remove_asks_and_on_yes_removes_the_servers_copy_the_line_and_the_panel()
+        Dim main As frmMain = Harness.Login()
+        Dim docs As String = Harness.LocalFolder("Docs", "a.txt", "a")
+        Gui.Run(Sub() main.uc3.checkAndAddFolder(docs))
+        Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(Harness.Stored("Docs"), "a.txt"))))
+        Dim remove As PictureBox = Harness.Part(mdlConfig.syncfol(0), "displaypanel_pic_removeoption")
+        Gui.Post(Sub() Gui.Click(remove))
+        Assert.Equal("Do you wish to remove this sync folder", Gui.Answer(DialogResult.No))
+        Assert.Equal({docs & "|Docs"}, SyncLines())
+        Gui.Post(Sub() Gui.Click(remove))
+        Gui.Answer(DialogResult.Yes)
+        Assert.True(Gui.WaitFor(Function() main.uc3.Panel2.Controls.Count = 0))
+        Assert.False(Directory.Exists(Harness.Stored("Docs")))
+        Assert.False(File.Exists(mdlConfig.usersyncfile))
+        Assert.True(File.Exists(Path.Combine(docs, "a.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub J14_over_quota_pauses_uploads_and_shows_the_alert_and_large_allotments_show_GB()
+        Dim main As frmMain = Harness.Login("0.001")
+        Directory.CreateDirectory(Harness.Stored("Web"))
+        File.WriteAllBytes(Path.Combine(Harness.Stored("Web"), "full.bin"), New Byte(10239) {})
+        Assert.True(Gui.WaitFor(Function() main.uc3.ugrade_alert_panel.Visible And Not main.uc3.Panel2.Visible, 25))
+        Dim docs As String = Harness.LocalFolder("Docs", "wait.txt", "w")
+        Gui.Run(Sub() main.uc3.checkAndAddFolder(docs))
+        Dim remaining As Label = Harness.Part(mdlConfig.syncfol(0), "displaypanel_label_remaining")
+        Assert.True(Gui.WaitFor(Function() remaining.Text.EndsWith(" Items")))
+        Threading.Thread.Sleep(2000)
+        Assert.False(File.Exists(Path.Combine(Harness.Stored("Docs"), "wait.txt")))
+
+        main = Harness.Login("10240")
+        Assert.True(Gui.WaitFor(Function() main.lblSizeInfo.Text = "0 GB of 10 GB"))
+    End Sub
 End Class
