@@ -353,6 +353,16 @@ Public Class SyncFolder
 
     End Sub
 
+    ''' <summary>
+    ''' The action being sent to the server, or "" while nothing is in progress.
+    ''' </summary>
+    Public Function getTransferInProgress() As String
+        If lasteventcompleted = True Then
+            Return ""
+        End If
+        Return currentuploadaction
+    End Function
+
     Private Function getFileType(dpath As String)
         If IO.File.Exists(dpath) Then
             Return "file"

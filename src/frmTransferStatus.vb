@@ -14,7 +14,13 @@ Public Class frmTransferStatus
     End Sub
 
     Private Sub frmTransferStatus_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
-
+        ' One line for each sync folder that is sending an action, with how far it has got.
+        lstTransfer.Items.Clear()
+        For Each sf As SyncFolder In If(syncfol, New SyncFolder() {})
+            If sf IsNot Nothing AndAlso sf.getTransferInProgress() <> "" Then
+                lstTransfer.Items.Add(sf.getTransferInProgress() & "  " & sf.upprogress & "%")
+            End If
+        Next
     End Sub
 
     ''' <summary>

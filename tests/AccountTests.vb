@@ -1,3 +1,4 @@
+<Collection("UI")>
 Public Class AccountTests
     Private Function Welcome() As frmLoad
         Harness.Fresh()

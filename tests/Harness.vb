@@ -6,6 +6,19 @@ Imports BrabezoServer
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
+''' <summary>Every test class is in this one collection; after the last test the UI thread ends.</summary>
+<CollectionDefinition("UI")>
+Public Class UICollection
+    Implements ICollectionFixture(Of UIShutdown)
+End Class
+
+Public Class UIShutdown
+    Implements IDisposable
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Gui.Shutdown()
+    End Sub
+End Class
+
 ''' <summary>
 ''' Mono's WinForms wants one UI thread: every form and control of the program is created and
 ''' driven on this one, and the test thread waits on it.
@@ -13,15 +26,34 @@ Imports BrabezoServer
 Friend Module Gui
     Private ui As Control
 
+    Private uiThread As Threading.Thread
+
+    ''' <summary>Closes every form and ends the UI thread, so the runner exits cleanly.</summary>
+    Sub Shutdown()
+        If ui Is Nothing Then Return
+        Run(Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If TypeOf f Is frmMain Then CType(f, frmMain).exitmode = ""
+                    f.Dispose()
+                Next
+                Application.ExitThread()
+            End Sub)
+        uiThread.Join(10000)
+    End Sub
+
     Private Sub EnsureStarted()
         If ui IsNot Nothing Then Return
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
+                                ' An exception in an event of the program is reported, not answered by closing
+                                ' every form (which asks "Are you sure you wish to Exit" and waits).
+                                AddHandler Application.ThreadException, Sub(sender, e) Console.Error.WriteLine(e.Exception)
                                 ui = New Control()
                                 ui.CreateControl()
                                 ready.Set()
                                 Application.Run()
                             End Sub)
+        uiThread = t
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True
         t.Start()
@@ -120,6 +152,16 @@ Friend Module Harness
         Return id
     End Function
 
+    ''' <summary>Takes the stand-in off line, or back on line at the same address.</summary>
+    Sub ServerOnline(ByVal online As Boolean)
+        If online Then
+            server = New StorageServer(New Uri(ServerUrl).Port, DataDir)
+            server.Start()
+        Else
+            server.Stop()
+        End If
+    End Sub
+
     Sub Fresh()
         If server Is Nothing Then
             DataDir = Path.Combine(Path.GetTempPath(), "brabezo-data-" & Guid.NewGuid().ToString("N"))
@@ -167,6 +209,40 @@ Friend Module Harness
                 WindowsApplication1.My.MyProject.Forms.frmMain = Nothing
             End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Mono's WebBrowser has no engine here, so its Navigate cannot go anywhere; this puts a
+    ''' recording engine in its place and returns the URLs that the program navigates to.
+    ''' </summary>
+    Function RecordNavigation(ByVal browser As WebBrowser) As List(Of String)
+        Dim urls As New List(Of String)
+        Dim webHost As FieldInfo = GetType(WebBrowserBase).GetField("webHost", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim navigation As Object = New Engine(webHost.FieldType.Assembly.GetType("Mono.WebBrowser.DOM.INavigation"),
+                                              Function(called)
+                                                  If called.MethodName = "Go" Then urls.Add(CStr(called.Args(0)))
+                                                  Return Nothing
+                                              End Function).GetTransparentProxy()
+        webHost.SetValue(browser, New Engine(webHost.FieldType, Function(called) If(called.MethodName = "get_Navigation", navigation, Nothing)).GetTransparentProxy())
+        Return urls
+    End Function
+
+    Private Class Engine
+        Inherits Runtime.Remoting.Proxies.RealProxy
+        Private ReadOnly answer As Func(Of Runtime.Remoting.Messaging.IMethodCallMessage, Object)
+
+        Sub New(ByVal face As Type, ByVal answer As Func(Of Runtime.Remoting.Messaging.IMethodCallMessage, Object))
+            MyBase.New(face)
+            Me.answer = answer
+        End Sub
+
+        Public Overrides Function Invoke(ByVal msg As Runtime.Remoting.Messaging.IMessage) As Runtime.Remoting.Messaging.IMessage
+            Dim called As Runtime.Remoting.Messaging.IMethodCallMessage = msg
+            Dim result As Object = answer(called)
+            Dim returns As Type = CType(called.MethodBase, MethodInfo).ReturnType
+            If result Is Nothing AndAlso returns.IsValueType AndAlso returns IsNot GetType(Void) Then result = Activator.CreateInstance(returns)
+            Return New Runtime.Remoting.Messaging.ReturnMessage(result, Nothing, 0, called.LogicalCallContext, called)
+        End Function
+    End Class
 
     ''' <summary>A SyncFolder's private part, such as its timers, watcher or display panel.</summary>
     Function Part(ByVal folder As SyncFolder, ByVal name As String) As Object

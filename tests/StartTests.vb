@@ -1,5 +1,6 @@
 Imports Microsoft.Win32
 
+<Collection("UI")>
 Public Class StartTests
     <Fact>
     Public Sub J1_start_shows_the_welcome_screen_seeds_uc_dbg_and_registers_run_at_startup()

@@ -1,3 +1,4 @@
+<Collection("UI")>
 Public Class SyncTests
     Private Function SyncLines() As String()
         Return File.ReadAllLines(mdlConfig.usersyncfile)
