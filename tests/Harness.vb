@@ -31,13 +31,20 @@ Friend Module Gui
     ''' <summary>Closes every form and ends the UI thread, so the runner exits cleanly.</summary>
     Sub Shutdown()
         If ui Is Nothing Then Return
+        ' The program's dialogs are closed but not disposed; a form left to the finalizer after
+        ' the display is gone takes Mono down.
+        Dim defaults As Object = WindowsApplication1.My.MyProject.Forms
         Run(Sub()
-                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                Dim forms As IEnumerable(Of Form) = Application.OpenForms.Cast(Of Form).Concat(
+                    defaults.GetType().GetFields(BindingFlags.Public Or BindingFlags.Instance).Select(Function(f) TryCast(f.GetValue(defaults), Form)))
+                For Each f As Form In forms.Where(Function(x) x IsNot Nothing).ToList()
                     If TypeOf f Is frmMain Then CType(f, frmMain).exitmode = ""
                     f.Dispose()
                 Next
-                Application.ExitThread()
             End Sub)
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Run(Sub() Application.ExitThread())
         uiThread.Join(10000)
     End Sub
 

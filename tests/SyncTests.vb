@@ -45,16 +45,18 @@ Public Class SyncTests
     <Fact>
     Public Sub J11_sync_up_at_start_and_live_then_chunks_a_big_file()
         Dim main As frmMain = Harness.Login()
-        Dim docs As String = Harness.LocalFolder("Docs", "Same.txt", "BBBB", "New.txt", "new", "Sub/Deep.txt", "deep", "Old.txt", "old")
+        Dim docs As String = Harness.LocalFolder("Docs", "Same.txt", "BBBB", "New.txt", "new", "Sub/Deep.txt", "deep", "Old.txt", "old", "Diff.txt", "local")
         ' The server already holds Same.txt (same size), and Gone.txt, which was deleted here.
         Dim stored As String = Harness.Stored("Docs")
         Directory.CreateDirectory(stored)
         File.WriteAllText(Path.Combine(stored, "Same.txt"), "AAAA")
         File.WriteAllText(Path.Combine(stored, "Gone.txt"), "gone")
+        File.WriteAllText(Path.Combine(stored, "Diff.txt"), "older copy")
         Gui.Run(Sub() main.uc3.checkAndAddFolder(docs))
         Dim storedFile = Function(rel As String) Path.Combine(stored, rel)
         Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Sub/Deep.txt")) And File.Exists(storedFile("New.txt")) And Not File.Exists(storedFile("Gone.txt"))))
         Assert.Equal("AAAA", File.ReadAllText(storedFile("Same.txt")))
+        Assert.True(Gui.WaitFor(Function() File.ReadAllText(storedFile("Diff.txt")) = "local"))
         Dim folder As SyncFolder = mdlConfig.syncfol(0)
         Assert.True(Gui.WaitFor(Function() Not CType(Harness.Part(folder, "displaypanel_label_remaining"), Label).Visible))
 
