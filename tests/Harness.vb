@@ -195,12 +195,17 @@ Friend Module Harness
 
     ''' <summary>The state of a program not started yet: no forms, no sync folders, no member.</summary>
     Sub Reset()
+        ' A transfer still running reports its progress to a panel that is about to go: let it end.
+        Dim folders As SyncFolder() = If(mdlConfig.syncfol, New SyncFolder() {}).Where(Function(f) f IsNot Nothing).ToArray()
+        Run(Sub()
+                For Each folder As SyncFolder In folders
+                    StopSync(folder)
+                Next
+            End Sub)
+        WaitFor(Function() folders.All(Function(f) f.getTransferInProgress() = ""), 15)
         Run(Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                     f.Hide()
-                Next
-                For Each folder As SyncFolder In If(mdlConfig.syncfol, New SyncFolder() {})
-                    StopSync(folder)
                 Next
                 mdlConfig.syncfol = Nothing
                 mdlConfig.count_index = 0
@@ -257,7 +262,6 @@ Friend Module Harness
     End Function
 
     Private Sub StopSync(ByVal folder As SyncFolder)
-        If folder Is Nothing Then Return
         CType(Part(folder, "tmrupload"), Windows.Forms.Timer).Enabled = False
         CType(Part(folder, "tmrdownload"), Windows.Forms.Timer).Enabled = False
         Try

@@ -133,6 +133,7 @@ Public Class WindowTests
             Assert.EndsWith("|" & Path.Combine(docs, "b.txt") & "  0%", Assert.Single(listed()))
         Finally
             silent.Stop()
+            held.ForEach(Sub(connection) connection.Close())
         End Try
     End Sub
 
