@@ -33,17 +33,24 @@ Friend Module Gui
         If ui Is Nothing Then Return
         ' The program's dialogs are closed but not disposed; a form left to the finalizer after
         ' the display is gone takes Mono down.
+        ' So is a control that no form holds (the screens not on show): all of them are let go and
+        ' finalized while the display is still there.
         Dim defaults As Object = WindowsApplication1.My.MyProject.Forms
         Run(Sub()
-                Dim forms As IEnumerable(Of Form) = Application.OpenForms.Cast(Of Form).Concat(
-                    defaults.GetType().GetFields(BindingFlags.Public Or BindingFlags.Instance).Select(Function(f) TryCast(f.GetValue(defaults), Form)))
-                For Each f As Form In forms.Where(Function(x) x IsNot Nothing).ToList()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                     If TypeOf f Is frmMain Then CType(f, frmMain).exitmode = ""
                     f.Dispose()
                 Next
+                For Each field As FieldInfo In defaults.GetType().GetFields(BindingFlags.Public Or BindingFlags.Instance)
+                    If TypeOf field.GetValue(defaults) Is frmMain Then CType(field.GetValue(defaults), frmMain).exitmode = ""
+                    field.SetValue(defaults, Nothing)
+                Next
+                mdlConfig.syncfol = Nothing
             End Sub)
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
+        For i As Integer = 1 To 3
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        Next
         Run(Sub() Application.ExitThread())
         uiThread.Join(10000)
     End Sub
