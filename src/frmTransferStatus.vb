@@ -17,8 +17,9 @@ Public Class frmTransferStatus
         ' One line for each sync folder that is sending an action, with how far it has got.
         lstTransfer.Items.Clear()
         For Each sf As SyncFolder In If(syncfol, New SyncFolder() {})
-            If sf IsNot Nothing AndAlso sf.getTransferInProgress() <> "" Then
-                lstTransfer.Items.Add(sf.getTransferInProgress() & "  " & sf.upprogress & "%")
+            Dim transfer As String = If(sf Is Nothing, "", sf.getTransferInProgress())
+            If transfer <> "" Then
+                lstTransfer.Items.Add(transfer & "  " & sf.upprogress & "%")
             End If
         Next
     End Sub

@@ -82,8 +82,7 @@ Friend Module Gui
             Dim shown As New List(Of String)
             ui.Invoke(Sub()
                           For Each open As Form In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal).ToList()
-                              Dim field As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                              shown.Add(If(field Is Nothing, open.Text, CStr(field.GetValue(open))))
+                              shown.Add(DialogText(open))
                               open.DialogResult = DialogResult.Cancel
                           Next
                       End Sub)
@@ -98,6 +97,12 @@ Friend Module Gui
                 Return True
             End Function)
     End Sub
+
+    ''' <summary>A message box's text (Mono keeps it in a field), or a form's title.</summary>
+    Private Function DialogText(ByVal f As Form) As String
+        Dim field As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return If(field Is Nothing, f.Text, CStr(field.GetValue(f)))
+    End Function
 
     ''' <summary>Starts an action that may open a modal dialog, without waiting for it.</summary>
     Sub Post(ByVal a As Action)
@@ -131,17 +136,20 @@ Friend Module Gui
     ''' <summary>Waits for an open dialog (a message box or a modal form), answers it and returns its text.</summary>
     Function Answer(Optional ByVal result As DialogResult = DialogResult.OK, Optional ByVal typeName As String = "MessageBoxForm") As String
         Dim text As String = Nothing
+        Dim answered As Form = Nothing
         Assert.True(WaitFor(Function()
                                 For Each f As Form In Application.OpenForms
                                     If f.GetType().Name = typeName AndAlso f.Visible Then
-                                        Dim field As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                        text = If(field Is Nothing, f.Text, CStr(field.GetValue(f)))
+                                        text = DialogText(f)
                                         f.DialogResult = result
+                                        answered = f
                                         Return True
                                     End If
                                 Next
                                 Return False
                             End Function), "no " & typeName & " opened")
+        ' Once it is gone, the code that opened it has gone on before the test's next step.
+        WaitFor(Function() Not answered.Visible)
         Return text
     End Function
 End Module

@@ -62,13 +62,13 @@ Public Class SyncTests
 
         ' Live changes: created, changed, renamed, deleted.
         File.WriteAllText(Path.Combine(docs, "Live.txt"), "live")
-        Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Live.txt"))))
+        Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Live.txt"))), "created")
         File.WriteAllText(Path.Combine(docs, "New.txt"), "changed")
-        Assert.True(Gui.WaitFor(Function() File.ReadAllText(storedFile("New.txt")) = "changed"))
+        Assert.True(Gui.WaitFor(Function() File.ReadAllText(storedFile("New.txt")) = "changed"), "changed")
         File.Move(Path.Combine(docs, "Old.txt"), Path.Combine(docs, "Renamed.txt"))
-        Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Renamed.txt")) And Not File.Exists(storedFile("Old.txt"))))
+        Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Renamed.txt")) And Not File.Exists(storedFile("Old.txt"))), "renamed")
         Directory.Delete(Path.Combine(docs, "Sub"), True)
-        Assert.True(Gui.WaitFor(Function() Not Directory.Exists(storedFile("Sub"))))
+        Assert.True(Gui.WaitFor(Function() Not Directory.Exists(storedFile("Sub"))), "deleted")
 
         ' A big file goes up in 8 MiB chunks: First, Middle and Last here.
         Dim big As String = Path.Combine(Path.GetDirectoryName(docs), "big.bin")
