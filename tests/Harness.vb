@@ -318,6 +318,14 @@ Friend Module Harness
         Return folder
     End Function
 
+    ''' <summary>Adds a new local folder Docs holding a.txt through Add Folder, once the server holds it.</summary>
+    Function SyncedFolder(ByVal main As frmMain) As String
+        Dim docs As String = LocalFolder("Docs", "a.txt", "a")
+        Run(Sub() main.uc3.checkAndAddFolder(docs))
+        Assert.True(WaitFor(Function() File.Exists(Path.Combine(Stored("Docs"), "a.txt"))))
+        Return docs
+    End Function
+
     ''' <summary>Shows frmLoad the way the application framework does at start.</summary>
     Function StartProgram() As frmLoad
         Return Run(Function()

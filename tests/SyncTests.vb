@@ -86,16 +86,14 @@ Public Class SyncTests
     <Fact>
     Public Sub J12_sync_down_applies_the_servers_changes_inside_the_folder_only()
         Dim main As frmMain = Harness.Login()
-        Dim docs As String = Harness.LocalFolder("Docs", "Keep.txt", "k")
-        Gui.Run(Sub() main.uc3.checkAndAddFolder(docs))
+        Dim docs As String = Harness.SyncedFolder(main)
         Dim stored As String = Harness.Stored("Docs")
-        Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(stored, "Keep.txt"))))
 
-        ' Another device places a folder with a file, and removes Keep.txt.
+        ' Another device places a folder with a file, and removes a.txt.
         Directory.CreateDirectory(Path.Combine(stored, "Web"))
         File.WriteAllText(Path.Combine(stored, "Web", "FromWeb.txt"), "web")
-        File.Delete(Path.Combine(stored, "Keep.txt"))
-        Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(docs, "Web", "FromWeb.txt")) And Not File.Exists(Path.Combine(docs, "Keep.txt")), 45))
+        File.Delete(Path.Combine(stored, "a.txt"))
+        Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(docs, "Web", "FromWeb.txt")) And Not File.Exists(Path.Combine(docs, "a.txt")), 45))
         Assert.Equal("web", File.ReadAllText(Path.Combine(docs, "Web", "FromWeb.txt")))
 
         ' An action whose path leads out of the sync folder is not applied.
@@ -108,9 +106,7 @@ Public Class SyncTests
     <Fact>
     Public Sub J13_remove_asks_and_on_yes_removes_the_servers_copy_the_line_and_the_panel()
         Dim main As frmMain = Harness.Login()
-        Dim docs As String = Harness.LocalFolder("Docs", "a.txt", "a")
-        Gui.Run(Sub() main.uc3.checkAndAddFolder(docs))
-        Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(Harness.Stored("Docs"), "a.txt"))))
+        Dim docs As String = Harness.SyncedFolder(main)
         Dim remove As PictureBox = Harness.Part(mdlConfig.syncfol(0), "displaypanel_pic_removeoption")
         Gui.Post(Sub() Gui.Click(remove))
         Assert.Equal("Do you wish to remove this sync folder", Gui.Answer(DialogResult.No))

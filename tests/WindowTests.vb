@@ -108,9 +108,7 @@ Public Class WindowTests
     <Fact>
     Public Sub J21_transfer_status_lists_the_transfer_in_progress_and_nothing_when_idle()
         Dim main As frmMain = Harness.Login()
-        Dim docs As String = Harness.LocalFolder("Docs", "a.txt", "a")
-        Gui.Run(Sub() main.uc3.checkAndAddFolder(docs))
-        Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(Harness.Stored("Docs"), "a.txt"))))
+        Dim docs As String = Harness.SyncedFolder(main)
         Dim listed = Function() As String()
                          Gui.Post(Sub() main.mnu_Tools_TransferStatus.PerformClick())
                          Dim status As frmTransferStatus = Gui.OpenForm("frmTransferStatus")
