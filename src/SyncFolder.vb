@@ -82,11 +82,11 @@ Public Class SyncFolder
     End Sub
 
     Private Sub generateSyncFileList()
-        Dim syncpath As String = "&memberid=" & memberid & "&localpath=" & folpath.Replace("\", "|") & "&uniquefolder=" & uniquefolder & "&displaysyncname=" & folname
+        Dim syncpath As String = "&memberid=" & memberid & "&localpath=" & Uri.EscapeDataString(folpath.Replace("\", "|")) & "&uniquefolder=" & uniquefolder & "&displaysyncname=" & Uri.EscapeDataString(folname)
         Dim rt As String = ""
         rt = xHT_getResponseText(myRemoteURL & "/vb/structure_creator.php?t=1" & syncpath)
         ' Unless the server gives a numeric, non-zero reply, the cfg lists from an earlier
-        ' download are read as they are.
+        ' download are read as they are; with none yet, the server is taken to hold nothing.
         If Trim(rt) = "" Then
 
         Else
@@ -97,15 +97,16 @@ Public Class SyncFolder
                 System.Net.GlobalProxySelection.Select = getProxyInUse()
                 ' The arguments after the target are user name, password, showUI False, a
                 ' 1,000,000 ms timeout and overwrite True.
-                My.Computer.Network.DownloadFile(myRemoteURL & "/vb/lists/f_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg", Application.StartupPath & "\f_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg", "", "", False, 1000000, True)
-                My.Computer.Network.DownloadFile(myRemoteURL & "/vb/lists/d_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg", Application.StartupPath & "\d_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg", "", "", False, 1000000, True)
+                My.Computer.Network.DownloadFile(myRemoteURL & "/vb/lists/f_" & memberid & "_" & uniquefolder & "_" & Uri.EscapeDataString(folname) & ".cfg", Application.StartupPath & "\f_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg", "", "", False, 1000000, True)
+                My.Computer.Network.DownloadFile(myRemoteURL & "/vb/lists/d_" & memberid & "_" & uniquefolder & "_" & Uri.EscapeDataString(folname) & ".cfg", Application.StartupPath & "\d_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg", "", "", False, 1000000, True)
             End If
         End If
 
         ' Each line is a server path and a size separated by "|". The server prefix is replaced
         ' with the local folder, and the result is lowercased; the comparisons ignore case, so the
         ' local entries keep their real case.
-        Dim tobesplit As Object = File.ReadAllText(Application.StartupPath & "\f_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg").Split(Chr(10))
+        Dim tobesplit As Object = New String() {}
+        If File.Exists(Application.StartupPath & "\f_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg") Then tobesplit = File.ReadAllText(Application.StartupPath & "\f_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg").Split(Chr(10))
         For Each item As String In tobesplit
             If Not item = "" Then
                 Dim tobeadded As String = item
@@ -123,8 +124,8 @@ Public Class SyncFolder
         Next
 
 
-        tobesplit = Nothing
-        tobesplit = File.ReadAllText(Application.StartupPath & "\d_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg").Split(Chr(10))
+        tobesplit = New String() {}
+        If File.Exists(Application.StartupPath & "\d_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg") Then tobesplit = File.ReadAllText(Application.StartupPath & "\d_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg").Split(Chr(10))
         For Each item As String In tobesplit
             If Not item = "" Then
                 Dim tobeadded As String = item
@@ -155,12 +156,14 @@ Public Class SyncFolder
         For k = 0 To lst_local_dir.Items.Count - 1
             tobesplit = Split(lst_local_dir.Items(k), "|")
             diritem = tobesplit(0)
-            ' FindString matches by prefix and ignores case, so an entry counts as present when
-            ' any item in the other list starts with it.
-            If (lst_web_dir.FindString(diritem) = -1) Then
+            ' FindString matches by prefix and ignores case; the "|" after the path makes it match
+            ' that whole path only.
+            If (lst_web_dir.FindString(diritem & "|") = -1) Then
                 ReDim Preserve tobeadded(i)
                 tobeadded(i) = "Added|" & diritem
-                actionlist.Items.Add(tobeadded(i))
+                SyncLock actionlist
+                    actionlist.Items.Add(tobeadded(i))
+                End SyncLock
                 i += 1
             End If
         Next
@@ -172,7 +175,7 @@ Public Class SyncFolder
         For k = 0 To lst_web_dir.Items.Count - 1
             tobesplit = Split(lst_web_dir.Items(k), "|")
             diritem = tobesplit(0)
-            If (lst_local_dir.FindString(diritem) = -1) Then
+            If (lst_local_dir.FindString(diritem & "|") = -1) Then
                 ReDim Preserve tobedeleted(i)
                 tobedeleted(i) = "Deleted|" & diritem
                 deleteactionlist.Items.Add(tobedeleted(i))
@@ -192,7 +195,7 @@ Public Class SyncFolder
             tobesplit = Split(lst_local_file.Items(j), "|")
             fileitem = tobesplit(0)
             filealreadyexists = False
-            k = lst_web_file.FindString(fileitem)
+            k = lst_web_file.FindString(fileitem & "|")
             If k >= 0 Then
                 Dim lf As Object = Split(lst_web_file.Items(k), "|")
                 If CLng(tobesplit(1)) <> CLng(lf(1)) Then
@@ -201,10 +204,12 @@ Public Class SyncFolder
             End If
 
             ' A file is queued when it is missing on the server or when the two sizes differ.
-            If (lst_web_file.FindString(fileitem) = -1 Or filealreadyexists = True) Then
+            If (lst_web_file.FindString(fileitem & "|") = -1 Or filealreadyexists = True) Then
                 ReDim Preserve tobeaddedfiles(i)
                 tobeaddedfiles(i) = "Added|" & fileitem
-                actionlist.Items.Add(tobeaddedfiles(i))
+                SyncLock actionlist
+                    actionlist.Items.Add(tobeaddedfiles(i))
+                End SyncLock
                 i += 1
             End If
         Next
@@ -215,7 +220,7 @@ Public Class SyncFolder
         For j = 0 To lst_web_file.Items.Count - 1
             tobesplit = Split(lst_web_file.Items(j), "|")
             fileitem = tobesplit(0)
-            If (lst_local_file.FindString(fileitem) = -1) Then
+            If (lst_local_file.FindString(fileitem & "|") = -1) Then
                 ReDim Preserve tobedeletedfiles(i)
                 tobedeletedfiles(i) = "Deleted|" & fileitem
                 deleteactionlist.Items.Add(tobedeletedfiles(i))
@@ -237,36 +242,46 @@ Public Class SyncFolder
         fsw.EnableRaisingEvents = True
     End Sub
 
+    ' The watcher's events come on pool threads while the upload worker takes from the queue, so
+    ' every use of actionlist is locked.
     Private Sub fsw_Changed(ByVal sender As Object, ByVal e As FileSystemEventArgs)
-        If actionlist.Items.Count > 0 Then
-            ' Only the last queued entry is checked. A change is dropped when that entry is
-            ' already Added or Modified for the same path, and changes to directories or to paths
-            ' no longer present are dropped too.
-            If actionlist.Items.Item(actionlist.Items.Count - 1) <> "Added|" & e.FullPath.ToString And actionlist.Items.Item(actionlist.Items.Count - 1) <> "Modified|" & e.FullPath.ToString And IO.File.Exists(e.FullPath.ToString) Then
+        SyncLock actionlist
+            If actionlist.Items.Count > 0 Then
+                ' Only the last queued entry is checked. A change is dropped when that entry is
+                ' already Added or Modified for the same path, and changes to directories or to
+                ' paths no longer present are dropped too.
+                If actionlist.Items.Item(actionlist.Items.Count - 1) <> "Added|" & e.FullPath.ToString And actionlist.Items.Item(actionlist.Items.Count - 1) <> "Modified|" & e.FullPath.ToString And IO.File.Exists(e.FullPath.ToString) Then
+                    actionlist.Items.Add("Modified|" & e.FullPath.ToString)
+                End If
+            Else
                 actionlist.Items.Add("Modified|" & e.FullPath.ToString)
             End If
-        Else
-            actionlist.Items.Add("Modified|" & e.FullPath.ToString)
-        End If
+        End SyncLock
     End Sub
 
     Private Sub fsw_Created(ByVal sender As Object, ByVal e As FileSystemEventArgs)
-        If actionlist.Items.Count > 0 Then
-            ' A create that follows a queued Modified for the same path is not queued again.
-            If actionlist.Items.Item(actionlist.Items.Count - 1) <> "Modified|" & e.FullPath.ToString Then
+        SyncLock actionlist
+            If actionlist.Items.Count > 0 Then
+                ' A create that follows a queued Modified for the same path is not queued again.
+                If actionlist.Items.Item(actionlist.Items.Count - 1) <> "Modified|" & e.FullPath.ToString Then
+                    actionlist.Items.Add("Added|" & e.FullPath.ToString)
+                End If
+            Else
                 actionlist.Items.Add("Added|" & e.FullPath.ToString)
             End If
-        Else
-            actionlist.Items.Add("Added|" & e.FullPath.ToString)
-        End If
+        End SyncLock
     End Sub
 
     Private Sub fsw_Deleted(ByVal sender As Object, ByVal e As FileSystemEventArgs)
-        actionlist.Items.Add("Deleted|" & e.FullPath.ToString)
+        SyncLock actionlist
+            actionlist.Items.Add("Deleted|" & e.FullPath.ToString)
+        End SyncLock
     End Sub
 
     Private Sub fsw_Renamed(ByVal sender As Object, ByVal e As RenamedEventArgs)
-        actionlist.Items.Add("Renamed|" & e.FullPath.ToString & "|" & e.OldFullPath.ToString)
+        SyncLock actionlist
+            actionlist.Items.Add("Renamed|" & e.FullPath.ToString & "|" & e.OldFullPath.ToString)
+        End SyncLock
     End Sub
 
     Private Sub startUploadWorker()
@@ -280,9 +295,13 @@ Public Class SyncFolder
         ' One action is taken per run, and the 100 ms upload timer starts the next run. Nothing is
         ' dequeued while the previous action is pending, while totalsizealloted is not above
         ' totalsizeconsumed, or while isinternetavailable is False.
-        If actionlist.Items.Count > 0 And lasteventcompleted = True And totalsizealloted > totalsizeconsumed And isinternetavailable = True Then
-            tosend = actionlist.Items.Item(0).ToString
-            actionlist.Items.RemoveAt(0)
+        SyncLock actionlist
+            If actionlist.Items.Count > 0 And lasteventcompleted = True And totalsizealloted > totalsizeconsumed And isinternetavailable = True Then
+                tosend = actionlist.Items.Item(0).ToString
+                actionlist.Items.RemoveAt(0)
+            End If
+        End SyncLock
+        If tosend <> "" Then
             upprogress = 0
             ' Every path through sendActionToServer, or the upload completion event, must set this
             ' back to True. Otherwise the queue stops draining.
@@ -310,8 +329,9 @@ Public Class SyncFolder
         ' Added or Modified entry for it falls to the final branch and is dropped.
         Dim filetype As String = getFileType(actionitem)
 
-        ' Paths go into the query string with "\" replaced by "|".
-        syncpath = "&memberid=" & memberid & "&localpath=" & folpath.Replace("\", "|") & "&uniquefolder=" & uniquefolder & "&displaysyncname=" & folname
+        ' Paths go into the query string with "\" replaced by "|", escaped so that a name with "&",
+        ' "#", "+" or a space arrives whole.
+        syncpath = "&memberid=" & memberid & "&localpath=" & Uri.EscapeDataString(folpath.Replace("\", "|")) & "&uniquefolder=" & uniquefolder & "&displaysyncname=" & Uri.EscapeDataString(folname)
         If (modeofaction = "Added" Or modeofaction = "Modified") And filetype = "file" Then
             System.Windows.Forms.Application.DoEvents()
             Try
@@ -322,10 +342,10 @@ Public Class SyncFolder
                     If New FileInfo(actionitem).Length <= 524288000 Then
                         AddHandler myWebClient.UploadProgressChanged, AddressOf WebClient_UploadProgressChanged
                         AddHandler myWebClient.UploadFileCompleted, AddressOf WebClient_UploadFileCompleted
-                        myWebClient.UploadFileAsync(New Uri(myRemoteURL & "/vb/uploader.php?filepath=" & actionitem.Replace("\", "|") & syncpath), actionitem)
+                        myWebClient.UploadFileAsync(New Uri(myRemoteURL & "/vb/uploader.php?filepath=" & Uri.EscapeDataString(actionitem.Replace("\", "|")) & syncpath), actionitem)
                     Else
                         initBigUpload()
-                        uploadBigFile(myRemoteURL & "/vb/v-" & currentversion & "/uploader_big.php?filepath=" & actionitem.Replace("\", "|") & syncpath, actionitem)
+                        uploadBigFile(myRemoteURL & "/vb/v-" & currentversion & "/uploader_big.php?filepath=" & Uri.EscapeDataString(actionitem.Replace("\", "|")) & syncpath, actionitem)
                     End If
                 Else
                     lasteventcompleted = True
@@ -337,15 +357,15 @@ Public Class SyncFolder
 
         ElseIf modeofaction = "Added" And filetype = "dir" Then
 
-            xHT_getResponseText(myRemoteURL & "/vb/dircreater.php?dirpath=" & actionitem.Replace("\", "|") & syncpath)
+            xHT_getResponseText(myRemoteURL & "/vb/dircreater.php?dirpath=" & Uri.EscapeDataString(actionitem.Replace("\", "|")) & syncpath)
             lasteventcompleted = True
         ElseIf modeofaction = "Deleted" Then
 
-            xHT_getResponseText(myRemoteURL & "/vb/deleter.php?filepath=" & actionitem.Replace("\", "|") & syncpath)
+            xHT_getResponseText(myRemoteURL & "/vb/deleter.php?filepath=" & Uri.EscapeDataString(actionitem.Replace("\", "|")) & syncpath)
             lasteventcompleted = True
         ElseIf modeofaction = "Renamed" Then
             ' The third field holds the old path.
-            xHT_getResponseText(myRemoteURL & "/vb/renamer.php?newfile=" & actionitem.Replace("\", "|") & "&oldfile=" & tobesplit(2).ToString.Replace("\", "|") & syncpath)
+            xHT_getResponseText(myRemoteURL & "/vb/renamer.php?newfile=" & Uri.EscapeDataString(actionitem.Replace("\", "|")) & "&oldfile=" & Uri.EscapeDataString(tobesplit(2).ToString.Replace("\", "|")) & syncpath)
             lasteventcompleted = True
         Else
             lasteventcompleted = True
@@ -384,6 +404,13 @@ Public Class SyncFolder
     End Sub
 
     Private Sub WebClient_UploadFileCompleted(ByVal sender As Object, ByVal e As UploadFileCompletedEventArgs)
+        ' A failed upload is logged and queued again, unless the folder is being removed.
+        If e.Error IsNot Nothing And isrequestcancelled = False Then
+            writeToLogFile("7 " & e.Error.Message)
+            SyncLock actionlist
+                actionlist.Items.Add(currentuploadaction)
+            End SyncLock
+        End If
         lasteventcompleted = True
     End Sub
 
@@ -480,7 +507,7 @@ Public Class SyncFolder
     End Sub
 
     Private Sub generateDownloadActionList(fpath As String, fname As String)
-        Dim t As String = xHT_getResponseText(myRemoteURL & "/vb/downloadactioncreater.php?displaysyncname=" & folname & "&memberid=" & memberid & "&uniquefolder=" & uniquefolder)
+        Dim t As String = xHT_getResponseText(myRemoteURL & "/vb/downloadactioncreater.php?displaysyncname=" & Uri.EscapeDataString(folname) & "&memberid=" & memberid & "&uniquefolder=" & uniquefolder)
         ' The server separates actions with the two characters "\/". An empty piece is skipped
         ' later.
         Dim tobesplit As Array = Split(t, "\/")
@@ -515,7 +542,9 @@ Public Class SyncFolder
                     ' An existing local file is left as it is and is not overwritten.
                     If Not IO.File.Exists(filepath) Then
                         Try
-                            My.Computer.Network.DownloadFile(myRemoteURL & "/" & tobesplit(2).ToString, filepath)
+                            ' Each part of the server path is escaped, so a name with "#" or "&" is
+                            ' fetched whole.
+                            My.Computer.Network.DownloadFile(myRemoteURL & "/" & String.Join("/", Array.ConvertAll(tobesplit(2).ToString.Split("/"c), AddressOf Uri.EscapeDataString)), filepath)
                         Catch ex As Exception
                             writeToLogFile("4 " & ex.Message)
                         End Try
@@ -697,7 +726,7 @@ Public Class SyncFolder
 
     Private Sub label_sharepic_click(sender As Object, e As EventArgs)
         frmMain.showActiveControl(frmMain.uc2)
-        frmMain.uc2.screen2_uc2_webrowser.Navigate("http://www.syncservice.example/user/app_index.php?name_page=app_sync&member_id=" & memberid & "&sync_dir=" & uniquefolder & "|" & folname)
+        frmMain.uc2.screen2_uc2_webrowser.Navigate("http://www.syncservice.example/user/app_index.php?name_page=app_sync&member_id=" & memberid & "&sync_dir=" & uniquefolder & "|" & Uri.EscapeDataString(folname))
     End Sub
 
     Private Sub label_synfolder_hover(sender As Object, e As EventArgs)
@@ -795,7 +824,7 @@ Public Class SyncFolder
     Dim deleteworker As New BackgroundWorker
 
     Private Sub stopworker_start(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
-        Dim bt As String = xHT_getResponseText(myRemoteURL & "/vb/deleter.php?localpath=" & folpath.Replace("\", "|") & "&filepath=" & folpath.Replace("\", "|") & "&memberid=" & memberid & "&displaysyncname=" & folname & "&uniquefolder=" & uniquefolder)
+        Dim bt As String = xHT_getResponseText(myRemoteURL & "/vb/deleter.php?localpath=" & Uri.EscapeDataString(folpath.Replace("\", "|")) & "&filepath=" & Uri.EscapeDataString(folpath.Replace("\", "|")) & "&memberid=" & memberid & "&displaysyncname=" & Uri.EscapeDataString(folname) & "&uniquefolder=" & uniquefolder)
         Dim tbs As Array
         Try
             tbs = Split(bt, "|")
@@ -807,6 +836,8 @@ Public Class SyncFolder
         Catch ex As Exception
 
         End Try
+        ' A failed request waits 10 seconds before stopworker_completed sends it again.
+        If isremovesucceed = False Then Threading.Thread.Sleep(10000)
     End Sub
 
     Private Sub stopworker_completed(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
@@ -815,7 +846,7 @@ Public Class SyncFolder
             removeDisplayPanel(frmMain.uc3.Panel2)
             syncfol(indexnum).Finalize()
         Else
-            ' A failed removal request is sent again until the server confirms it.
+            ' A failed removal request is sent again, 10 seconds later, until the server confirms it.
             stopworker.RunWorkerAsync()
         End If
     End Sub
@@ -933,7 +964,7 @@ Public Class SyncFolder
             progbar.Invoke(New Action(Of Integer)(AddressOf UpdateProgressBigUploader), progressPercentage)
         Else
             Try
-                Dim pct As Double = (((currentchunk * chunksize) - bsent) / ftotalsize) * 100
+                Dim pct As Double = ((((currentchunk - 1) * chunksize) + bsent) / ftotalsize) * 100
                 ' Capped at the bar's maximum of 100. A value out of range would throw, and that
                 ' is caught and logged below.
                 If pct > 100 Then
@@ -950,7 +981,22 @@ Public Class SyncFolder
     Private Sub biguploader_UploadDataCompleted(sender As Object, e As UploadDataCompletedEventArgs)
         Dim temp As WebClient
         temp = CType(sender, WebClient)
-        ' Every completion moves on to the next chunk and re-enters the sender with an empty path.
+        ' A chunk that failed or was cancelled ends the upload: the file is closed and, unless the
+        ' folder is being removed, the error is logged and the action queued again.
+        If e.Error IsNot Nothing Then
+            bs.Close()
+            fstream.Close()
+            If isrequestcancelled = False Then
+                writeToLogFile("8 " & e.Error.Message)
+                SyncLock actionlist
+                    actionlist.Items.Add(currentuploadaction)
+                End SyncLock
+            End If
+            lasteventcompleted = True
+            Exit Sub
+        End If
+        ' Every other completion moves on to the next chunk and re-enters the sender with an empty
+        ' path.
         currentchunk = currentchunk + 1
         uploadBigFile(upurl, "")
     End Sub
@@ -962,8 +1008,8 @@ Public Class SyncFolder
         For k As Integer = 0 To deleteactionlist.Items.Count - 1
             tobesplit = Split(deleteactionlist.Items.Item(k), "|")
             actionitem = tobesplit(1)
-            syncpath = "&memberid=" & memberid & "&localpath=" & folpath.Replace("\", "|") & "&uniquefolder=" & uniquefolder & "&displaysyncname=" & folname
-            t = xHT_getResponseText(myRemoteURL & "/vb/v-" & currentversion & "/deleter_cleanup.php?filepath=" & actionitem.Replace("\", "|") & syncpath)
+            syncpath = "&memberid=" & memberid & "&localpath=" & Uri.EscapeDataString(folpath.Replace("\", "|")) & "&uniquefolder=" & uniquefolder & "&displaysyncname=" & Uri.EscapeDataString(folname)
+            t = xHT_getResponseText(myRemoteURL & "/vb/v-" & currentversion & "/deleter_cleanup.php?filepath=" & Uri.EscapeDataString(actionitem.Replace("\", "|")) & syncpath)
         Next
     End Sub
 

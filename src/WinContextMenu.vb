@@ -14,8 +14,8 @@ Module WinContextMenu
         Try
 
             ' Keys under the current user's Software\Classes affect only that user.
-            rootKey1 = Registry.CurrentUser.CreateSubKey("Software\Classes\Folder")
-            rootKey1 = Registry.CurrentUser.CreateSubKey("Software\Classes\Folder\Shell")
+            Registry.CurrentUser.CreateSubKey("Software\Classes\Folder").Close()
+            Registry.CurrentUser.CreateSubKey("Software\Classes\Folder\Shell").Close()
             rootKey1 = Registry.CurrentUser.CreateSubKey("Software\Classes\Folder\Shell\Brabezo")
             If rootKey1 IsNot Nothing Then
                 ' The unnamed default value is the text Explorer shows in the menu.

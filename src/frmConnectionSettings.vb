@@ -23,7 +23,7 @@ Public Class frmConnectionSettings
                 Exit Sub
             End Try
 
-            connsettings = connsettings & "^^^^^" & proxy_url.Text & "^^^^^" & proxy_port.Text & "^^^^^" & proxy_username.Text & "^^^^^" & proxy_password.Text & "^^^^^" & proxy_domain.Text
+            connsettings = connsettings & "^^^^^" & proxy_url.Text & "^^^^^" & proxy_port.Text & "^^^^^" & proxy_username.Text & "^^^^^" & protectSetting(proxy_password.Text) & "^^^^^" & proxy_domain.Text
         End If
 
         File.WriteAllText(userconnfile, connsettings)
@@ -60,7 +60,7 @@ Public Class frmConnectionSettings
             proxy_url.Text = a(1)
             proxy_port.Text = a(2)
             proxy_username.Text = a(3)
-            proxy_password.Text = a(4)
+            proxy_password.Text = unprotectSetting(a(4))
             proxy_domain.Text = a(5)
         End If
     End Sub

@@ -354,7 +354,7 @@ Public Class frmMain
     End Sub
 
     Private Sub button_chat_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles button_chat.MouseEnter
-        Dim tp As New ToolTip
+        Static tp As New ToolTip
         tp.SetToolTip(button_chat, "Chat Coming Soon...")
     End Sub
 
@@ -363,7 +363,7 @@ Public Class frmMain
     End Sub
 
     Private Sub button_av_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles button_av.MouseEnter
-        Dim tp As New ToolTip
+        Static tp As New ToolTip
         tp.SetToolTip(button_av, "Audio Video Coming Soon...")
     End Sub
 

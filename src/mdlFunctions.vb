@@ -8,8 +8,8 @@ Module mdlFunctions
 
     ''' <summary>
     ''' Returns an empty string when the request fails or the body is empty. Otherwise it returns
-    ''' the whole body, since ReadToEnd consumes the stream on the first pass. The response is closed
-    ''' so that its connection serves the next request.
+    ''' the whole body, since ReadToEnd consumes the stream on the first pass. The response is closed,
+    ''' error replies and failed reads included, so that its connection serves the next request.
     ''' </summary>
     Public Function xHT_getResponseText(ByVal surl As String) As Object
         Dim myHttp As System.Net.HttpWebRequest
@@ -24,23 +24,30 @@ Module mdlFunctions
         Try
             myResponse = myHttp.GetResponse
         Catch ex As Exception
+            ' An error reply (such as 404 or 500) holds its connection too until it is closed.
+            If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
             Return ""
         End Try
 
         dataStream = myResponse.GetResponseStream
         readStream = New StreamReader(dataStream)
 
-        While (readStream.Peek >= 0)
-            xHT_getResponseText = readStream.ReadToEnd
-        End While
-        myResponse.Close()
+        Try
+            While (readStream.Peek >= 0)
+                xHT_getResponseText = readStream.ReadToEnd
+            End While
+        Finally
+            readStream.Close()
+            myResponse.Close()
+        End Try
 
         Return xHT_getResponseText.ToString
     End Function
 
     ''' <summary>
     ''' userconnfile holds fields split on "^^^^^": flag, host, port, user, password, domain. A flag
-    ''' of 0 returns a WebProxy with no address, so requests go direct.
+    ''' of 0 returns a WebProxy with no address, so requests go direct. The password is kept
+    ''' encrypted (protectSetting).
     ''' </summary>
     Public Function getProxyInUse()
         Dim webproxy As New WebProxy
@@ -56,14 +63,32 @@ Module mdlFunctions
             If userconnectarr(3) <> "" Then
                 ' An empty domain field uses the two-argument credential.
                 If userconnectarr(5) = "" Then
-                    webproxy.Credentials = New System.Net.NetworkCredential(userconnectarr(3), userconnectarr(4))
+                    webproxy.Credentials = New System.Net.NetworkCredential(userconnectarr(3), unprotectSetting(userconnectarr(4)))
                 Else
-                    webproxy.Credentials = New System.Net.NetworkCredential(userconnectarr(3), userconnectarr(4), userconnectarr(5))
+                    webproxy.Credentials = New System.Net.NetworkCredential(userconnectarr(3), unprotectSetting(userconnectarr(4)), userconnectarr(5))
                 End If
 
             End If
             Return webproxy
         End If
+    End Function
+
+    ''' <summary>
+    ''' A saved secret is encrypted for the current Windows user and kept as Base64.
+    ''' </summary>
+    Public Function protectSetting(ByVal plain As String) As String
+        Return System.Convert.ToBase64String(ProtectedData.Protect(UTF8.GetBytes(plain), Nothing, DataProtectionScope.CurrentUser))
+    End Function
+
+    ''' <summary>
+    ''' A value that cannot be decrypted, such as one saved in plain text before, comes back as it is.
+    ''' </summary>
+    Public Function unprotectSetting(ByVal stored As String) As String
+        Try
+            Return UTF8.GetString(ProtectedData.Unprotect(System.Convert.FromBase64String(stored), Nothing, DataProtectionScope.CurrentUser))
+        Catch ex As Exception
+            Return stored
+        End Try
     End Function
 
 
@@ -79,6 +104,7 @@ Module mdlFunctions
             Dim sizegetarr As Array = Split(sizegetstring, "|")
             totalsizealloted = sizegetarr(1)
             totalsizeconsumed = Math.Round(CDbl(sizegetarr(2)), 2)
+            totalsizeunit = "MB"
             ' Above 5120, both figures are shown in GB. For example, 10240 becomes 10 and 2560.5
             ' becomes 2.5.
             If totalsizealloted > 5120 Then

@@ -51,8 +51,10 @@ Module mdlMD5
             Catch ex As CryptographicException
                 remtext = File.ReadAllText(remfilepath)
             End Try
-            ' The first line is the user name and the second is the password.
+            ' The first line is the user name and the second is the password. Without a second line
+            ' nothing is remembered.
             Dim getarr As Array = Split(remtext, Environment.NewLine)
+            If getarr.Length < 2 Then Return False
             frmLoad.uc3.screen1_uc3_username.Text = getarr(0)
             frmLoad.uc3.screen1_uc3_password.Text = getarr(1)
             frmLoad.uc3.screen1_uc3_keepmelogged.Checked = True

@@ -20,13 +20,15 @@ Public Class screen1_uc3
             Exit Sub
         End If
 
+        ' The box keeps what was typed, so a retry after no reply is hashed only once.
+        Dim passwordhash As String = screen1_uc3_password.Text
         If mdlMD5.isdirectlogin = False Then
-            screen1_uc3_password.Text = mdlMD5.makeMD5Hash(screen1_uc3_password.Text)
+            passwordhash = mdlMD5.makeMD5Hash(screen1_uc3_password.Text)
         End If
 
         'try to login!
         Dim response
-        response = mdlFunctions.xHT_getResponseText(mdlConfig.myRemoteURL & "/vb/v-" & mdlConfig.currentversion & "/processings.php?dowhat=login&username=" & Uri.EscapeDataString(screen1_uc3_username.Text) & "&password=" & screen1_uc3_password.Text & "&uniquefolder=" & mdlConfig.uniquefolder & "&rnd=" & Rnd(99999))
+        response = mdlFunctions.xHT_getResponseText(mdlConfig.myRemoteURL & "/vb/v-" & mdlConfig.currentversion & "/processings.php?dowhat=login&username=" & Uri.EscapeDataString(screen1_uc3_username.Text) & "&password=" & passwordhash & "&uniquefolder=" & mdlConfig.uniquefolder & "&rnd=" & Rnd(99999))
 
 
         If Trim(response) = "" Then
@@ -45,7 +47,7 @@ Public Class screen1_uc3
         Try
             If (CLng(response) <> Nothing) Then
                 mdlConfig.memberid = response
-                mdlMD5.setRememberDetails(screen1_uc3_username.Text, screen1_uc3_password.Text, screen1_uc3_keepmelogged.Checked)
+                mdlMD5.setRememberDetails(screen1_uc3_username.Text, passwordhash, screen1_uc3_keepmelogged.Checked)
                 frmLoad.Hide()
                 frmMain.Show()
             Else

@@ -64,9 +64,10 @@ Public Class AccountTests
     <Fact>
     Public Sub J3_no_reply_opens_the_error_dialog_and_its_proxy_settings()
         Dim load As frmLoad = LoginScreen()
+        Harness.AddMember("amy@example.com", "secret1")
         Gui.Post(Sub()
                      mdlConfig.myRemoteURL = "http://127.0.0.1:1"
-                     load.uc3.screen1_uc3_username.Text = "ann@example.com"
+                     load.uc3.screen1_uc3_username.Text = "amy@example.com"
                      load.uc3.screen1_uc3_password.Text = "secret1"
                      Gui.Click(load.uc3.screen1_uc3_loginbutton)
                  End Sub)
@@ -75,6 +76,12 @@ Public Class AccountTests
         Gui.Post(Sub() dialog.cmdProxySettings.PerformClick())
         Gui.OpenForm("frmConnectionSettings").DialogResult = DialogResult.Cancel
         Assert.True(Gui.WaitFor(Function() Not dialog.Visible))
+        ' Trying again once the server answers logs in with the same password.
+        Gui.Run(Sub()
+                    mdlConfig.myRemoteURL = Harness.ServerUrl
+                    Gui.Click(load.uc3.screen1_uc3_loginbutton)
+                End Sub)
+        Assert.True(Gui.Run(Function() WindowsApplication1.My.MyProject.Forms.frmMain.Visible))
     End Sub
 
     <Fact>
@@ -101,6 +108,12 @@ Public Class AccountTests
         Assert.True(Gui.WaitFor(Function() WindowsApplication1.My.MyProject.Forms.frmMain.Visible))
         Assert.Equal(id, mdlConfig.memberid)
         Assert.Equal(mdlMD5.makeMD5Hash("pa55"), Gui.Run(Function() again.uc3.screen1_uc3_password.Text))
+
+        ' A saved file that holds no second line is no remembered login: the welcome screen shows.
+        File.WriteAllText(Path.Combine(Application.StartupPath, "lld.dbg"), "bob@example.com")
+        Harness.Reset()
+        Dim third As frmLoad = Harness.StartProgram()
+        Assert.True(Gui.WaitFor(Function() third.Panel2.Controls.Contains(third.uc1)))
     End Sub
 
     <Fact>
@@ -224,6 +237,7 @@ Public Class AccountTests
         Assert.Equal("Setting saved", Gui.Answer())
         cred = mdlFunctions.getProxyInUse().Credentials
         Assert.Equal("u|p|corp", cred.UserName & "|" & cred.Password & "|" & cred.Domain)
+        Assert.DoesNotContain("^^^^^p^^^^^", File.ReadAllText(conn))
 
         Gui.Post(Sub()
                      form.connectiontype.Checked = True

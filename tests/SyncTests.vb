@@ -52,9 +52,19 @@ Public Class SyncTests
         File.WriteAllText(Path.Combine(stored, "Same.txt"), "AAAA")
         File.WriteAllText(Path.Combine(stored, "Gone.txt"), "gone")
         File.WriteAllText(Path.Combine(stored, "Diff.txt"), "older copy")
+        ' A name that begins another one on the other side is still a different entry.
+        File.WriteAllText(Path.Combine(docs, "Memo.txt"), "abc")
+        File.WriteAllText(Path.Combine(stored, "Memo.txt.bak"), "xyz")
+        File.WriteAllText(Path.Combine(docs, "Plan.txt.bak"), "p")
+        File.WriteAllText(Path.Combine(stored, "Plan.txt"), "p")
+        Directory.CreateDirectory(Path.Combine(docs, "Pic"))
+        Directory.CreateDirectory(Path.Combine(stored, "Pictures"))
+        Directory.CreateDirectory(Path.Combine(docs, "Artwork"))
+        Directory.CreateDirectory(Path.Combine(stored, "Art"))
         Gui.Run(Sub() main.uc3.checkAndAddFolder(docs))
         Dim storedFile = Function(rel As String) Path.Combine(stored, rel)
         Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Sub/Deep.txt")) And File.Exists(storedFile("New.txt")) And Not File.Exists(storedFile("Gone.txt"))))
+        Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Memo.txt")) And Directory.Exists(storedFile("Pic")) And Not File.Exists(storedFile("Plan.txt")) And Not Directory.Exists(storedFile("Art"))), "prefix names")
         Assert.Equal("AAAA", File.ReadAllText(storedFile("Same.txt")))
         Assert.True(Gui.WaitFor(Function() File.ReadAllText(storedFile("Diff.txt")) = "local"))
         Dim folder As SyncFolder = mdlConfig.syncfol(0)
@@ -63,6 +73,8 @@ Public Class SyncTests
         ' Live changes: created, changed, renamed, deleted.
         File.WriteAllText(Path.Combine(docs, "Live.txt"), "live")
         Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("Live.txt"))), "created")
+        File.WriteAllText(Path.Combine(docs, "A&B #1+.txt"), "amp")
+        Assert.True(Gui.WaitFor(Function() File.Exists(storedFile("A&B #1+.txt"))), "a name with &, # and +")
         File.WriteAllText(Path.Combine(docs, "New.txt"), "changed")
         Assert.True(Gui.WaitFor(Function() File.ReadAllText(storedFile("New.txt")) = "changed"), "changed")
         File.Move(Path.Combine(docs, "Old.txt"), Path.Combine(docs, "Renamed.txt"))
@@ -84,6 +96,50 @@ Public Class SyncTests
     End Sub
 
     <Fact>
+    Public Sub J11_failed_uploads_are_logged_and_sent_again_and_a_start_without_lists_still_compares()
+        Dim main As frmMain = Harness.Login()
+        Dim docs As String = Harness.SyncedFolder(main)
+        Dim log As String = Path.Combine(Application.StartupPath, mdlConfig.memberid & "_Docs.log")
+        Dim logged As Long = New FileInfo(log).Length
+        ' What the size check saw while the server was away is forgotten, so the window stays.
+        Dim online = Sub() Gui.Run(Sub()
+                                       mdlConfig.isinternetavailable = True
+                                       mdlConfig.attemptreconnect = False
+                                   End Sub)
+        Harness.ServerOnline(False)
+        Try
+            ' A chunk that fails ends the big upload and is logged.
+            Gui.Run(Sub() mdlConfig.syncfol(0).uploadBigFile(Harness.ServerUrl & "/vb/v-1.2.3/uploader_big.php?filepath=" & Path.Combine(docs, "Big.bin") & "&memberid=" & mdlConfig.memberid & "&localpath=" & docs & "&uniquefolder=" & mdlConfig.uniquefolder & "&displaysyncname=Docs", Path.Combine(docs, "a.txt")))
+            Assert.True(Gui.WaitFor(Function() New FileInfo(log).Length > logged), "big upload error logged")
+            ' A file that fails to go up is sent again once the server is back.
+            File.WriteAllText(Path.Combine(docs, "b.txt"), "b")
+            Assert.True(Gui.WaitFor(Function() CStr(Harness.Part(mdlConfig.syncfol(0), "currentuploadaction")).EndsWith("b.txt")))
+            Threading.Thread.Sleep(1000)
+        Finally
+            Harness.ServerOnline(True)
+            online()
+        End Try
+        Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(Harness.Stored("Docs"), "b.txt"))), "sent again")
+
+        ' The first start of a folder while the server does not answer: there are no lists yet,
+        ' and what is here goes up once the server answers.
+        Dim name As String = "New" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim fresh As String = Harness.LocalFolder(name, "first.txt", "1")
+        Gui.Run(Sub()
+                    mdlConfig.myRemoteURL = "http://127.0.0.1:1"
+                    main.uc3.checkAndAddFolder(fresh)
+                End Sub)
+        Dim compared As ListBox = Harness.Part(mdlConfig.syncfol(1), "lst_local_file")
+        Try
+            Assert.True(Gui.WaitFor(Function() compared.Items.Count > 0), "compared")
+        Finally
+            mdlConfig.myRemoteURL = Harness.ServerUrl
+            online()
+        End Try
+        Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(Harness.Stored(name), "first.txt"))))
+    End Sub
+
+    <Fact>
     Public Sub J12_sync_down_applies_the_servers_changes_inside_the_folder_only()
         Dim main As frmMain = Harness.Login()
         Dim docs As String = Harness.SyncedFolder(main)
@@ -92,8 +148,10 @@ Public Class SyncTests
         ' Another device places a folder with a file, and removes a.txt.
         Directory.CreateDirectory(Path.Combine(stored, "Web"))
         File.WriteAllText(Path.Combine(stored, "Web", "FromWeb.txt"), "web")
+        File.WriteAllText(Path.Combine(stored, "Web", "#2 & more.txt"), "hash")
         File.Delete(Path.Combine(stored, "a.txt"))
         Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(docs, "Web", "FromWeb.txt")) And Not File.Exists(Path.Combine(docs, "a.txt")), 45))
+        Assert.True(Gui.WaitFor(Function() File.Exists(Path.Combine(docs, "Web", "#2 & more.txt"))), "a name with # and &")
         Assert.Equal("web", File.ReadAllText(Path.Combine(docs, "Web", "FromWeb.txt")))
 
         ' An action whose path leads out of the sync folder is not applied.
@@ -111,8 +169,33 @@ Public Class SyncTests
         Gui.Post(Sub() Gui.Click(remove))
         Assert.Equal("Do you wish to remove this sync folder", Gui.Answer(DialogResult.No))
         Assert.Equal({docs & "|Docs"}, SyncLines())
+
+        ' While the server does not answer, the removal is asked again after a pause, not at once.
+        Dim away As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        away.Start()
+        Dim asked As Integer = 0
+        Dim refuse As New Threading.Thread(Sub()
+                                               Try
+                                                   While True
+                                                       away.AcceptTcpClient().Close()
+                                                       Threading.Interlocked.Increment(asked)
+                                                   End While
+                                               Catch ex As Exception
+                                               End Try
+                                           End Sub)
+        refuse.IsBackground = True
+        refuse.Start()
+        mdlConfig.myRemoteURL = "http://127.0.0.1:" & CType(away.LocalEndpoint, Net.IPEndPoint).Port
         Gui.Post(Sub() Gui.Click(remove))
         Gui.Answer(DialogResult.Yes)
+        Threading.Thread.Sleep(3000)
+        away.Stop()
+        Gui.Run(Sub()
+                    mdlConfig.myRemoteURL = Harness.ServerUrl
+                    mdlConfig.isinternetavailable = True
+                    mdlConfig.attemptreconnect = False
+                End Sub)
+        Assert.InRange(asked, 1, 4)
         Assert.True(Gui.WaitFor(Function() main.uc3.Panel2.Controls.Count = 0))
         Assert.False(Directory.Exists(Harness.Stored("Docs")))
         Assert.False(File.Exists(mdlConfig.usersyncfile))

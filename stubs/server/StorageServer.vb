@@ -77,7 +77,8 @@ Public Class StorageServer
 
     Private Function Handle(ByVal req As HttpListenerRequest) As Byte()
         Dim q As Specialized.NameValueCollection = req.QueryString
-        Dim page As String = req.Url.AbsolutePath
+        ' The raw path: Mono's req.Url is unescaped already, so a "#" in a stored name would cut it.
+        Dim page As String = req.RawUrl.Split("?"c)(0)
         Dim script As String = page.Substring(page.LastIndexOf("/"c) + 1)
         If Not script.EndsWith(".php") Then
             Dim served As String = Path.Combine(dataDir, Uri.UnescapeDataString(page).TrimStart("/"c))
