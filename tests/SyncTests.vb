@@ -101,7 +101,9 @@ Public Class SyncTests
         Dim docs As String = Harness.SyncedFolder(main)
         Dim log As String = Path.Combine(Application.StartupPath, mdlConfig.memberid & "_Docs.log")
         Dim logged As Long = New FileInfo(log).Length
-        ' What the size check saw while the server was away is forgotten, so the window stays.
+        ' While the server is away the window does not restart (J15), and what the size check saw
+        ' then is forgotten.
+        Gui.Run(Sub() main.inettimer.Enabled = False)
         Dim online = Sub() Gui.Run(Sub()
                                        mdlConfig.isinternetavailable = True
                                        mdlConfig.attemptreconnect = False
@@ -170,7 +172,9 @@ Public Class SyncTests
         Assert.Equal("Do you wish to remove this sync folder", Gui.Answer(DialogResult.No))
         Assert.Equal({docs & "|Docs"}, SyncLines())
 
-        ' While the server does not answer, the removal is asked again after a pause, not at once.
+        ' While the server does not answer, the removal is asked again after a pause, not at once;
+        ' the window does not restart meanwhile (J15).
+        Gui.Run(Sub() main.inettimer.Enabled = False)
         Dim away As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         away.Start()
         Dim asked As Integer = 0
