@@ -105,8 +105,9 @@ Public Class SyncFolder
         ' Each line is a server path and a size separated by "|". The server prefix is replaced
         ' with the local folder, and the result is lowercased; the comparisons ignore case, so the
         ' local entries keep their real case.
+        Dim listfile As String = Application.StartupPath & "\f_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg"
         Dim tobesplit As Object = New String() {}
-        If File.Exists(Application.StartupPath & "\f_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg") Then tobesplit = File.ReadAllText(Application.StartupPath & "\f_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg").Split(Chr(10))
+        If File.Exists(listfile) Then tobesplit = File.ReadAllText(listfile).Split(Chr(10))
         For Each item As String In tobesplit
             If Not item = "" Then
                 Dim tobeadded As String = item
@@ -124,8 +125,9 @@ Public Class SyncFolder
         Next
 
 
+        listfile = Application.StartupPath & "\d_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg"
         tobesplit = New String() {}
-        If File.Exists(Application.StartupPath & "\d_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg") Then tobesplit = File.ReadAllText(Application.StartupPath & "\d_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg").Split(Chr(10))
+        If File.Exists(listfile) Then tobesplit = File.ReadAllText(listfile).Split(Chr(10))
         For Each item As String In tobesplit
             If Not item = "" Then
                 Dim tobeadded As String = item
@@ -406,12 +408,19 @@ Public Class SyncFolder
     Private Sub WebClient_UploadFileCompleted(ByVal sender As Object, ByVal e As UploadFileCompletedEventArgs)
         ' A failed upload is logged and queued again, unless the folder is being removed.
         If e.Error IsNot Nothing And isrequestcancelled = False Then
-            writeToLogFile("7 " & e.Error.Message)
-            SyncLock actionlist
-                actionlist.Items.Add(currentuploadaction)
-            End SyncLock
+            requeueFailedAction("7 " & e.Error.Message)
         End If
         lasteventcompleted = True
+    End Sub
+
+    ''' <summary>
+    ''' Logs why the action being sent failed and puts it back at the end of the queue.
+    ''' </summary>
+    Private Sub requeueFailedAction(logmsg As String)
+        writeToLogFile(logmsg)
+        SyncLock actionlist
+            actionlist.Items.Add(currentuploadaction)
+        End SyncLock
     End Sub
 
     Private Sub UpdateProgress(progressPercentage As Integer)
@@ -987,10 +996,7 @@ Public Class SyncFolder
             bs.Close()
             fstream.Close()
             If isrequestcancelled = False Then
-                writeToLogFile("8 " & e.Error.Message)
-                SyncLock actionlist
-                    actionlist.Items.Add(currentuploadaction)
-                End SyncLock
+                requeueFailedAction("8 " & e.Error.Message)
             End If
             lasteventcompleted = True
             Exit Sub
