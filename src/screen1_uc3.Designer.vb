@@ -27,14 +27,14 @@ Partial Class screen1_uc3
         Me.screen1_uc3_forgotpassword = New System.Windows.Forms.Label
         Me.screen1_uc3_username = New System.Windows.Forms.TextBox
         Me.screen1_uc3_password = New System.Windows.Forms.TextBox
-        Me.screen1_uc4_PictureBox4 = New System.Windows.Forms.PictureBox
+        Me.screen1_uc3_PictureBox4 = New System.Windows.Forms.PictureBox
         Me.screen1_uc3_PictureBox2 = New System.Windows.Forms.PictureBox
         Me.screen1_uc3_PictureBox3 = New System.Windows.Forms.PictureBox
         Me.screen1_uc3_loginbutton = New System.Windows.Forms.PictureBox
         Me.screen1_uc3_PictureBox1 = New System.Windows.Forms.PictureBox
-        Me.scree1_uc4_connectionsettings = New System.Windows.Forms.Label
+        Me.screen1_uc3_connectionsettings = New System.Windows.Forms.Label
         Me.picboxbeta = New System.Windows.Forms.PictureBox
-        CType(Me.screen1_uc4_PictureBox4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.screen1_uc3_PictureBox4, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.screen1_uc3_PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.screen1_uc3_PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.screen1_uc3_loginbutton, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -131,14 +131,14 @@ Partial Class screen1_uc3
         Me.screen1_uc3_password.Size = New System.Drawing.Size(195, 24)
         Me.screen1_uc3_password.TabIndex = 21
         '
-        'screen1_uc4_PictureBox4
+        'screen1_uc3_PictureBox4
         '
-        Me.screen1_uc4_PictureBox4.Image = My.Resources.Resources.text_seprator
-        Me.screen1_uc4_PictureBox4.Location = New System.Drawing.Point(32, 442)
-        Me.screen1_uc4_PictureBox4.Name = "screen1_uc4_PictureBox4"
-        Me.screen1_uc4_PictureBox4.Size = New System.Drawing.Size(336, 15)
-        Me.screen1_uc4_PictureBox4.TabIndex = 23
-        Me.screen1_uc4_PictureBox4.TabStop = False
+        Me.screen1_uc3_PictureBox4.Image = My.Resources.Resources.text_seprator
+        Me.screen1_uc3_PictureBox4.Location = New System.Drawing.Point(32, 442)
+        Me.screen1_uc3_PictureBox4.Name = "screen1_uc3_PictureBox4"
+        Me.screen1_uc3_PictureBox4.Size = New System.Drawing.Size(336, 15)
+        Me.screen1_uc3_PictureBox4.TabIndex = 23
+        Me.screen1_uc3_PictureBox4.TabStop = False
         '
         'screen1_uc3_PictureBox2
         '
@@ -187,17 +187,17 @@ Partial Class screen1_uc3
         Me.screen1_uc3_PictureBox1.TabIndex = 9
         Me.screen1_uc3_PictureBox1.TabStop = False
         '
-        'scree1_uc4_connectionsettings
+        'screen1_uc3_connectionsettings
         '
-        Me.scree1_uc4_connectionsettings.AutoSize = True
-        Me.scree1_uc4_connectionsettings.BackColor = System.Drawing.Color.LightCyan
-        Me.scree1_uc4_connectionsettings.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.scree1_uc4_connectionsettings.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.scree1_uc4_connectionsettings.Location = New System.Drawing.Point(252, 413)
-        Me.scree1_uc4_connectionsettings.Name = "scree1_uc4_connectionsettings"
-        Me.scree1_uc4_connectionsettings.Size = New System.Drawing.Size(115, 15)
-        Me.scree1_uc4_connectionsettings.TabIndex = 24
-        Me.scree1_uc4_connectionsettings.Text = "Connection Settings"
+        Me.screen1_uc3_connectionsettings.AutoSize = True
+        Me.screen1_uc3_connectionsettings.BackColor = System.Drawing.Color.LightCyan
+        Me.screen1_uc3_connectionsettings.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.screen1_uc3_connectionsettings.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.screen1_uc3_connectionsettings.Location = New System.Drawing.Point(252, 413)
+        Me.screen1_uc3_connectionsettings.Name = "screen1_uc3_connectionsettings"
+        Me.screen1_uc3_connectionsettings.Size = New System.Drawing.Size(115, 15)
+        Me.screen1_uc3_connectionsettings.TabIndex = 24
+        Me.screen1_uc3_connectionsettings.Text = "Connection Settings"
         '
         'picboxbeta
         '
@@ -217,8 +217,8 @@ Partial Class screen1_uc3
         Me.BackColor = System.Drawing.Color.Transparent
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Controls.Add(Me.picboxbeta)
-        Me.Controls.Add(Me.scree1_uc4_connectionsettings)
-        Me.Controls.Add(Me.screen1_uc4_PictureBox4)
+        Me.Controls.Add(Me.screen1_uc3_connectionsettings)
+        Me.Controls.Add(Me.screen1_uc3_PictureBox4)
         Me.Controls.Add(Me.screen1_uc3_password)
         Me.Controls.Add(Me.screen1_uc3_PictureBox2)
         Me.Controls.Add(Me.screen1_uc3_username)
@@ -234,7 +234,7 @@ Partial Class screen1_uc3
         Me.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.Name = "screen1_uc3"
         Me.Size = New System.Drawing.Size(400, 509)
-        CType(Me.screen1_uc4_PictureBox4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.screen1_uc3_PictureBox4, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.screen1_uc3_PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.screen1_uc3_PictureBox3, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.screen1_uc3_loginbutton, System.ComponentModel.ISupportInitialize).EndInit()
@@ -256,8 +256,8 @@ Partial Class screen1_uc3
     Friend WithEvents screen1_uc3_username As System.Windows.Forms.TextBox
     Friend WithEvents screen1_uc3_PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents screen1_uc3_password As System.Windows.Forms.TextBox
-    Friend WithEvents screen1_uc4_PictureBox4 As System.Windows.Forms.PictureBox
-    Friend WithEvents scree1_uc4_connectionsettings As System.Windows.Forms.Label
+    Friend WithEvents screen1_uc3_PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents screen1_uc3_connectionsettings As System.Windows.Forms.Label
     Friend WithEvents picboxbeta As System.Windows.Forms.PictureBox
 
 End Class

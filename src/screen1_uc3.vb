@@ -68,7 +68,7 @@ Public Class screen1_uc3
         frmLoad.Panel2.Controls.Add(frmLoad.uc5)
     End Sub
 
-    Private Sub scree1_uc4_connectionsettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scree1_uc4_connectionsettings.Click
+    Private Sub screen1_uc3_connectionsettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles screen1_uc3_connectionsettings.Click
         frmConnectionSettings.ShowDialog()
     End Sub
 

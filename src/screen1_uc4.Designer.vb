@@ -21,26 +21,26 @@ Partial Class screen1_uc4
     Private Sub InitializeComponent()
         Me.screen1_uc4_Label4 = New System.Windows.Forms.Label
         Me.screen1_uc4_Label1 = New System.Windows.Forms.Label
-        Me.screen1_uc4_keepmelogged = New System.Windows.Forms.CheckBox
+        Me.screen1_uc4_agreetopolicy = New System.Windows.Forms.CheckBox
         Me.screen1_uc4_label3 = New System.Windows.Forms.Label
         Me.screen1_uc4_label2 = New System.Windows.Forms.Label
-        Me.screen1_uc4_forgotpassword = New System.Windows.Forms.Label
+        Me.screen1_uc4_policy = New System.Windows.Forms.Label
         Me.screen1_uc4_username = New System.Windows.Forms.TextBox
         Me.screen1_uc4_password = New System.Windows.Forms.TextBox
         Me.screen1_uc4_firstname = New System.Windows.Forms.TextBox
         Me.screen1_uc4_Label6 = New System.Windows.Forms.Label
         Me.screen1_uc4_lastname = New System.Windows.Forms.TextBox
         Me.screen1_uc4_Label5 = New System.Windows.Forms.Label
-        Me.screen1_uc5_PictureBox7 = New System.Windows.Forms.PictureBox
+        Me.screen1_uc4_PictureBox7 = New System.Windows.Forms.PictureBox
         Me.screen1_uc4_PictureBox5 = New System.Windows.Forms.PictureBox
         Me.screen1_uc4_PictureBox4 = New System.Windows.Forms.PictureBox
         Me.screen1_uc4_PictureBox2 = New System.Windows.Forms.PictureBox
         Me.screen1_uc4_PictureBox3 = New System.Windows.Forms.PictureBox
         Me.screen1_uc4_createaccount = New System.Windows.Forms.PictureBox
         Me.screen1_uc4_PictureBox1 = New System.Windows.Forms.PictureBox
-        Me.scree1_uc4_connectionsettings = New System.Windows.Forms.Label
+        Me.screen1_uc4_connectionsettings = New System.Windows.Forms.Label
         Me.picboxbeta = New System.Windows.Forms.PictureBox
-        CType(Me.screen1_uc5_PictureBox7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.screen1_uc4_PictureBox7, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.screen1_uc4_PictureBox5, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.screen1_uc4_PictureBox4, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.screen1_uc4_PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -72,17 +72,17 @@ Partial Class screen1_uc4
         Me.screen1_uc4_Label1.Text = "Password"
         Me.screen1_uc4_Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'screen1_uc4_keepmelogged
+        'screen1_uc4_agreetopolicy
         '
-        Me.screen1_uc4_keepmelogged.AutoSize = True
-        Me.screen1_uc4_keepmelogged.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.screen1_uc4_keepmelogged.Font = New System.Drawing.Font("Calibri", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.screen1_uc4_keepmelogged.Location = New System.Drawing.Point(138, 326)
-        Me.screen1_uc4_keepmelogged.Name = "screen1_uc4_keepmelogged"
-        Me.screen1_uc4_keepmelogged.Size = New System.Drawing.Size(99, 18)
-        Me.screen1_uc4_keepmelogged.TabIndex = 29
-        Me.screen1_uc4_keepmelogged.Text = "I agree to the"
-        Me.screen1_uc4_keepmelogged.UseVisualStyleBackColor = True
+        Me.screen1_uc4_agreetopolicy.AutoSize = True
+        Me.screen1_uc4_agreetopolicy.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.screen1_uc4_agreetopolicy.Font = New System.Drawing.Font("Calibri", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.screen1_uc4_agreetopolicy.Location = New System.Drawing.Point(138, 326)
+        Me.screen1_uc4_agreetopolicy.Name = "screen1_uc4_agreetopolicy"
+        Me.screen1_uc4_agreetopolicy.Size = New System.Drawing.Size(99, 18)
+        Me.screen1_uc4_agreetopolicy.TabIndex = 29
+        Me.screen1_uc4_agreetopolicy.Text = "I agree to the"
+        Me.screen1_uc4_agreetopolicy.UseVisualStyleBackColor = True
         '
         'screen1_uc4_label3
         '
@@ -106,18 +106,18 @@ Partial Class screen1_uc4
         Me.screen1_uc4_label2.TabIndex = 17
         Me.screen1_uc4_label2.Text = "Login"
         '
-        'screen1_uc4_forgotpassword
+        'screen1_uc4_policy
         '
-        Me.screen1_uc4_forgotpassword.AutoSize = True
-        Me.screen1_uc4_forgotpassword.BackColor = System.Drawing.Color.Transparent
-        Me.screen1_uc4_forgotpassword.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.screen1_uc4_forgotpassword.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.screen1_uc4_forgotpassword.ForeColor = System.Drawing.Color.DeepSkyBlue
-        Me.screen1_uc4_forgotpassword.Location = New System.Drawing.Point(231, 326)
-        Me.screen1_uc4_forgotpassword.Name = "screen1_uc4_forgotpassword"
-        Me.screen1_uc4_forgotpassword.Size = New System.Drawing.Size(96, 15)
-        Me.screen1_uc4_forgotpassword.TabIndex = 18
-        Me.screen1_uc4_forgotpassword.Text = "Brabezo Policy"
+        Me.screen1_uc4_policy.AutoSize = True
+        Me.screen1_uc4_policy.BackColor = System.Drawing.Color.Transparent
+        Me.screen1_uc4_policy.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.screen1_uc4_policy.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.screen1_uc4_policy.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.screen1_uc4_policy.Location = New System.Drawing.Point(231, 326)
+        Me.screen1_uc4_policy.Name = "screen1_uc4_policy"
+        Me.screen1_uc4_policy.Size = New System.Drawing.Size(96, 15)
+        Me.screen1_uc4_policy.TabIndex = 18
+        Me.screen1_uc4_policy.Text = "Brabezo Policy"
         '
         'screen1_uc4_username
         '
@@ -178,14 +178,14 @@ Partial Class screen1_uc4
         Me.screen1_uc4_Label5.Text = "Last Name"
         Me.screen1_uc4_Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'screen1_uc5_PictureBox7
+        'screen1_uc4_PictureBox7
         '
-        Me.screen1_uc5_PictureBox7.Image = My.Resources.Resources.text_seprator
-        Me.screen1_uc5_PictureBox7.Location = New System.Drawing.Point(32, 436)
-        Me.screen1_uc5_PictureBox7.Name = "screen1_uc5_PictureBox7"
-        Me.screen1_uc5_PictureBox7.Size = New System.Drawing.Size(336, 15)
-        Me.screen1_uc5_PictureBox7.TabIndex = 29
-        Me.screen1_uc5_PictureBox7.TabStop = False
+        Me.screen1_uc4_PictureBox7.Image = My.Resources.Resources.text_seprator
+        Me.screen1_uc4_PictureBox7.Location = New System.Drawing.Point(32, 436)
+        Me.screen1_uc4_PictureBox7.Name = "screen1_uc4_PictureBox7"
+        Me.screen1_uc4_PictureBox7.Size = New System.Drawing.Size(336, 15)
+        Me.screen1_uc4_PictureBox7.TabIndex = 29
+        Me.screen1_uc4_PictureBox7.TabStop = False
         '
         'screen1_uc4_PictureBox5
         '
@@ -259,17 +259,17 @@ Partial Class screen1_uc4
         Me.screen1_uc4_PictureBox1.TabIndex = 9
         Me.screen1_uc4_PictureBox1.TabStop = False
         '
-        'scree1_uc4_connectionsettings
+        'screen1_uc4_connectionsettings
         '
-        Me.scree1_uc4_connectionsettings.AutoSize = True
-        Me.scree1_uc4_connectionsettings.BackColor = System.Drawing.Color.LightCyan
-        Me.scree1_uc4_connectionsettings.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.scree1_uc4_connectionsettings.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.scree1_uc4_connectionsettings.Location = New System.Drawing.Point(227, 418)
-        Me.scree1_uc4_connectionsettings.Name = "scree1_uc4_connectionsettings"
-        Me.scree1_uc4_connectionsettings.Size = New System.Drawing.Size(115, 15)
-        Me.scree1_uc4_connectionsettings.TabIndex = 30
-        Me.scree1_uc4_connectionsettings.Text = "Connection Settings"
+        Me.screen1_uc4_connectionsettings.AutoSize = True
+        Me.screen1_uc4_connectionsettings.BackColor = System.Drawing.Color.LightCyan
+        Me.screen1_uc4_connectionsettings.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.screen1_uc4_connectionsettings.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.screen1_uc4_connectionsettings.Location = New System.Drawing.Point(227, 418)
+        Me.screen1_uc4_connectionsettings.Name = "screen1_uc4_connectionsettings"
+        Me.screen1_uc4_connectionsettings.Size = New System.Drawing.Size(115, 15)
+        Me.screen1_uc4_connectionsettings.TabIndex = 30
+        Me.screen1_uc4_connectionsettings.Text = "Connection Settings"
         '
         'picboxbeta
         '
@@ -289,8 +289,8 @@ Partial Class screen1_uc4
         Me.BackColor = System.Drawing.Color.Transparent
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Controls.Add(Me.picboxbeta)
-        Me.Controls.Add(Me.scree1_uc4_connectionsettings)
-        Me.Controls.Add(Me.screen1_uc5_PictureBox7)
+        Me.Controls.Add(Me.screen1_uc4_connectionsettings)
+        Me.Controls.Add(Me.screen1_uc4_PictureBox7)
         Me.Controls.Add(Me.screen1_uc4_lastname)
         Me.Controls.Add(Me.screen1_uc4_PictureBox5)
         Me.Controls.Add(Me.screen1_uc4_Label5)
@@ -301,18 +301,18 @@ Partial Class screen1_uc4
         Me.Controls.Add(Me.screen1_uc4_PictureBox2)
         Me.Controls.Add(Me.screen1_uc4_username)
         Me.Controls.Add(Me.screen1_uc4_PictureBox3)
-        Me.Controls.Add(Me.screen1_uc4_forgotpassword)
+        Me.Controls.Add(Me.screen1_uc4_policy)
         Me.Controls.Add(Me.screen1_uc4_label2)
         Me.Controls.Add(Me.screen1_uc4_label3)
         Me.Controls.Add(Me.screen1_uc4_createaccount)
-        Me.Controls.Add(Me.screen1_uc4_keepmelogged)
+        Me.Controls.Add(Me.screen1_uc4_agreetopolicy)
         Me.Controls.Add(Me.screen1_uc4_Label1)
         Me.Controls.Add(Me.screen1_uc4_Label4)
         Me.Controls.Add(Me.screen1_uc4_PictureBox1)
         Me.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.Name = "screen1_uc4"
         Me.Size = New System.Drawing.Size(400, 509)
-        CType(Me.screen1_uc5_PictureBox7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.screen1_uc4_PictureBox7, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.screen1_uc4_PictureBox5, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.screen1_uc4_PictureBox4, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.screen1_uc4_PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
@@ -327,11 +327,11 @@ Partial Class screen1_uc4
     Friend WithEvents screen1_uc4_PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents screen1_uc4_Label4 As System.Windows.Forms.Label
     Friend WithEvents screen1_uc4_Label1 As System.Windows.Forms.Label
-    Friend WithEvents screen1_uc4_keepmelogged As System.Windows.Forms.CheckBox
+    Friend WithEvents screen1_uc4_agreetopolicy As System.Windows.Forms.CheckBox
     Friend WithEvents screen1_uc4_createaccount As System.Windows.Forms.PictureBox
     Friend WithEvents screen1_uc4_label3 As System.Windows.Forms.Label
     Friend WithEvents screen1_uc4_label2 As System.Windows.Forms.Label
-    Friend WithEvents screen1_uc4_forgotpassword As System.Windows.Forms.Label
+    Friend WithEvents screen1_uc4_policy As System.Windows.Forms.Label
     Friend WithEvents screen1_uc4_PictureBox3 As System.Windows.Forms.PictureBox
     Friend WithEvents screen1_uc4_username As System.Windows.Forms.TextBox
     Friend WithEvents screen1_uc4_PictureBox2 As System.Windows.Forms.PictureBox
@@ -342,8 +342,8 @@ Partial Class screen1_uc4
     Friend WithEvents screen1_uc4_lastname As System.Windows.Forms.TextBox
     Friend WithEvents screen1_uc4_PictureBox5 As System.Windows.Forms.PictureBox
     Friend WithEvents screen1_uc4_Label5 As System.Windows.Forms.Label
-    Friend WithEvents screen1_uc5_PictureBox7 As System.Windows.Forms.PictureBox
-    Friend WithEvents scree1_uc4_connectionsettings As System.Windows.Forms.Label
+    Friend WithEvents screen1_uc4_PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents screen1_uc4_connectionsettings As System.Windows.Forms.Label
     Friend WithEvents picboxbeta As System.Windows.Forms.PictureBox
 
 End Class

@@ -26,7 +26,7 @@ Public Class screen1_uc4
             MsgBox("Please enter password")
             screen1_uc4_password.Focus()
             Exit Sub
-        ElseIf screen1_uc4_keepmelogged.Checked = False Then
+        ElseIf screen1_uc4_agreetopolicy.Checked = False Then
             MsgBox("You must agree to Brabezo Policy first.")
             Exit Sub
         End If
@@ -53,13 +53,13 @@ Public Class screen1_uc4
 
     End Sub
 
-    Private Sub screen1_uc4_forgotpassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles screen1_uc4_forgotpassword.Click
+    Private Sub screen1_uc4_policy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles screen1_uc4_policy.Click
         System.Diagnostics.Process.Start("http://www.cloudvault.example/privacy-policy.html")
 
     End Sub
 
 
-    Private Sub scree1_uc4_connectionsettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scree1_uc4_connectionsettings.Click
+    Private Sub screen1_uc4_connectionsettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles screen1_uc4_connectionsettings.Click
         frmConnectionSettings.ShowDialog()
     End Sub
 End Class

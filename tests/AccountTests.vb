@@ -130,7 +130,7 @@ Public Class AccountTests
             {"Please enter email", Sub() uc4.screen1_uc4_username.Text = "cy@"},
             {"Please enter valid email address", Sub() uc4.screen1_uc4_username.Text = "cy@example.com"},
             {"Please enter password", Sub() uc4.screen1_uc4_password.Text = "n3w"},
-            {"You must agree to Brabezo Policy first.", Sub() uc4.screen1_uc4_keepmelogged.Checked = True}}
+            {"You must agree to Brabezo Policy first.", Sub() uc4.screen1_uc4_agreetopolicy.Checked = True}}
         For Each check As KeyValuePair(Of String, Action) In fill
             Gui.Post(Sub() Gui.Click(uc4.screen1_uc4_createaccount))
             Assert.Equal(check.Key, Gui.Answer())
