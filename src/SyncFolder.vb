@@ -107,13 +107,13 @@ Public Class SyncFolder
         ' local entries keep their real case.
         Dim listfile As String = Application.StartupPath & "\f_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg"
         Dim tobesplit As Object = New String() {}
-        If File.Exists(listfile) Then tobesplit = File.ReadAllText(listfile).Split(Chr(10))
+        If File.Exists(listfile) Then tobesplit = File.ReadAllText(listfile).Split(ControlChars.Lf)
         For Each item As String In tobesplit
             If Not item = "" Then
-                Dim tobeadded As String = item
-                tobeadded = tobeadded.Replace("../nas/uploads/" & memberid & "/sync/" & uniquefolder & "/" & folname, folpath)
-                tobeadded = tobeadded.Replace("/", Path.DirectorySeparatorChar)
-                lst_web_file.Items.Add(tobeadded.ToLower)
+                Dim webitem As String = item
+                webitem = webitem.Replace("../nas/uploads/" & memberid & "/sync/" & uniquefolder & "/" & folname, folpath)
+                webitem = webitem.Replace("/", Path.DirectorySeparatorChar)
+                lst_web_file.Items.Add(webitem.ToLower)
             End If
         Next
 
@@ -127,15 +127,15 @@ Public Class SyncFolder
 
         listfile = Application.StartupPath & "\d_" & memberid & "_" & uniquefolder & "_" & folname & ".cfg"
         tobesplit = New String() {}
-        If File.Exists(listfile) Then tobesplit = File.ReadAllText(listfile).Split(Chr(10))
+        If File.Exists(listfile) Then tobesplit = File.ReadAllText(listfile).Split(ControlChars.Lf)
         For Each item As String In tobesplit
             If Not item = "" Then
-                Dim tobeadded As String = item
-                tobeadded = tobeadded.Replace("../nas/uploads/" & memberid & "/sync/" & uniquefolder & "/" & folname, folpath)
-                tobeadded = tobeadded.Replace("/", Path.DirectorySeparatorChar)
+                Dim webitem As String = item
+                webitem = webitem.Replace("../nas/uploads/" & memberid & "/sync/" & uniquefolder & "/" & folname, folpath)
+                webitem = webitem.Replace("/", Path.DirectorySeparatorChar)
                 ' The root folder itself is not listed.
-                If tobeadded <> folpath & "|0" Then
-                    lst_web_dir.Items.Add(tobeadded.ToLower)
+                If webitem <> folpath & "|0" Then
+                    lst_web_dir.Items.Add(webitem.ToLower)
                 End If
             End If
         Next
@@ -252,11 +252,11 @@ Public Class SyncFolder
                 ' Only the last queued entry is checked. A change is dropped when that entry is
                 ' already Added or Modified for the same path, and changes to directories or to
                 ' paths no longer present are dropped too.
-                If actionlist.Items.Item(actionlist.Items.Count - 1) <> "Added|" & e.FullPath.ToString And actionlist.Items.Item(actionlist.Items.Count - 1) <> "Modified|" & e.FullPath.ToString And IO.File.Exists(e.FullPath.ToString) Then
-                    actionlist.Items.Add("Modified|" & e.FullPath.ToString)
+                If actionlist.Items.Item(actionlist.Items.Count - 1) <> "Added|" & e.FullPath And actionlist.Items.Item(actionlist.Items.Count - 1) <> "Modified|" & e.FullPath And IO.File.Exists(e.FullPath) Then
+                    actionlist.Items.Add("Modified|" & e.FullPath)
                 End If
             Else
-                actionlist.Items.Add("Modified|" & e.FullPath.ToString)
+                actionlist.Items.Add("Modified|" & e.FullPath)
             End If
         End SyncLock
     End Sub
@@ -265,24 +265,24 @@ Public Class SyncFolder
         SyncLock actionlist
             If actionlist.Items.Count > 0 Then
                 ' A create that follows a queued Modified for the same path is not queued again.
-                If actionlist.Items.Item(actionlist.Items.Count - 1) <> "Modified|" & e.FullPath.ToString Then
-                    actionlist.Items.Add("Added|" & e.FullPath.ToString)
+                If actionlist.Items.Item(actionlist.Items.Count - 1) <> "Modified|" & e.FullPath Then
+                    actionlist.Items.Add("Added|" & e.FullPath)
                 End If
             Else
-                actionlist.Items.Add("Added|" & e.FullPath.ToString)
+                actionlist.Items.Add("Added|" & e.FullPath)
             End If
         End SyncLock
     End Sub
 
     Private Sub fsw_Deleted(ByVal sender As Object, ByVal e As FileSystemEventArgs)
         SyncLock actionlist
-            actionlist.Items.Add("Deleted|" & e.FullPath.ToString)
+            actionlist.Items.Add("Deleted|" & e.FullPath)
         End SyncLock
     End Sub
 
     Private Sub fsw_Renamed(ByVal sender As Object, ByVal e As RenamedEventArgs)
         SyncLock actionlist
-            actionlist.Items.Add("Renamed|" & e.FullPath.ToString & "|" & e.OldFullPath.ToString)
+            actionlist.Items.Add("Renamed|" & e.FullPath & "|" & e.OldFullPath)
         End SyncLock
     End Sub
 
@@ -930,7 +930,6 @@ Public Class SyncFolder
                 If currentchunk = allchunks Then
                     tosendSize = lastchunksize
                 End If
-                ReDim filedata(tosendSize)
                 filedata = bs.ReadBytes(tosendSize)
                 AddHandler myWebClient.UploadProgressChanged, AddressOf biguploader_UploadProgressChanged
                 AddHandler myWebClient.UploadDataCompleted, AddressOf biguploader_UploadDataCompleted
@@ -988,8 +987,6 @@ Public Class SyncFolder
     End Sub
 
     Private Sub biguploader_UploadDataCompleted(sender As Object, e As UploadDataCompletedEventArgs)
-        Dim temp As WebClient
-        temp = CType(sender, WebClient)
         ' A chunk that failed or was cancelled ends the upload: the file is closed and, unless the
         ' folder is being removed, the error is logged and the action queued again.
         If e.Error IsNot Nothing Then

@@ -5,7 +5,7 @@ Module WinContextMenu
     ''' <summary>
     ''' Quoting %1 passes a folder path that contains spaces to the executable as one argument.
     ''' </summary>
-    Dim applicationName As String = Application.ExecutablePath & " " & Chr(34) & "%1" & Chr(34)
+    Dim applicationName As String = Application.ExecutablePath & " " & ControlChars.Quote & "%1" & ControlChars.Quote
     Public Function AddContext()
 
         Dim rootKey1, rootKey2 As RegistryKey
@@ -27,7 +27,7 @@ Module WinContextMenu
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         Finally
             If rootKey1 IsNot Nothing Then
                 rootKey1.Close()
@@ -57,7 +57,7 @@ Module WinContextMenu
                 Registry.CurrentUser.DeleteSubKey("Software\Classes\Folder\Shell\Brabezo")
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
         Return Nothing
     End Function

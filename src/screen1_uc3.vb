@@ -73,7 +73,7 @@ Public Class screen1_uc3
     End Sub
 
     Private Sub screen1_uc3_username_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles screen1_uc3_username.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             screen1_uc3_loginbutton_Click(sender, e)
         End If
     End Sub
@@ -83,7 +83,7 @@ Public Class screen1_uc3
     End Sub
 
     Private Sub screen1_uc3_password_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles screen1_uc3_password.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             screen1_uc3_loginbutton_Click(sender, e)
         End If
     End Sub

@@ -4,7 +4,7 @@ Public Class screen2_uc3
     Private Sub screen2_uc3_addfolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles screen2_uc3_addfolder.Click
         If browsefolder_addfolder.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' A drive root such as C:\ is three characters long, so this refuses whole drives.
-            If browsefolder_addfolder.SelectedPath.ToString.Length = 3 Then
+            If browsefolder_addfolder.SelectedPath.Length = 3 Then
                 MsgBox("You must select a folder intead of drive")
                 Exit Sub
             End If
@@ -49,11 +49,10 @@ Public Class screen2_uc3
     ''' </summary>
     Private Function addDisplayFolder(ByVal dpath As String)
         Dim lines As Array
-        Dim sycfilepath As String = usersyncfile
-        If File.Exists(sycfilepath) = False Then
-            File.Create(sycfilepath).Close()
+        If File.Exists(usersyncfile) = False Then
+            File.Create(usersyncfile).Close()
         End If
-        lines = IO.File.ReadAllLines(sycfilepath)
+        lines = IO.File.ReadAllLines(usersyncfile)
 
         If Not isValidPathToAdd(dpath, lines) Then
             Return False
@@ -62,9 +61,9 @@ Public Class screen2_uc3
             ' The first entry gets no leading newline, so the file never starts with a blank line
             ' or ends with a newline.
             If lines.Length = 0 Then
-                IO.File.AppendAllText(sycfilepath, dpath & "|" & newname)
+                IO.File.AppendAllText(usersyncfile, dpath & "|" & newname)
             Else
-                IO.File.AppendAllText(sycfilepath, vbNewLine & dpath & "|" & newname)
+                IO.File.AppendAllText(usersyncfile, vbNewLine & dpath & "|" & newname)
             End If
             Return True
         End If
@@ -91,9 +90,7 @@ Public Class screen2_uc3
         Dim firstcheck As Boolean = False
         newsuffix = 0
         Do Until firstcheck = True
-            If newsuffix = 0 Then
-                newname = newname
-            Else
+            If newsuffix <> 0 Then
                 newname = basename & " (" & newsuffix & ")"
             End If
 
@@ -153,11 +150,10 @@ Public Class screen2_uc3
     Private Sub screen2_uc3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim lines As Array
         Dim arrsplit As Array
-        Dim sycfilepath As String = usersyncfile
-        If File.Exists(sycfilepath) = False Then
-            File.Create(sycfilepath).Close()
+        If File.Exists(usersyncfile) = False Then
+            File.Create(usersyncfile).Close()
         End If
-        lines = IO.File.ReadAllLines(sycfilepath)
+        lines = IO.File.ReadAllLines(usersyncfile)
 
 
 
