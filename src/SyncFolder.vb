@@ -82,7 +82,7 @@ Public Class SyncFolder
     End Sub
 
     Private Sub generateSyncFileList()
-        Dim syncpath As String = "&memberid=" & memberid & "&localpath=" & Uri.EscapeDataString(folpath.Replace("\", "|")) & "&uniquefolder=" & uniquefolder & "&displaysyncname=" & Uri.EscapeDataString(folname)
+        Dim syncpath As String = getSyncPathQuery()
         Dim rt As String = ""
         rt = xHT_getResponseText(myRemoteURL & "/vb/structure_creator.php?t=1" & syncpath)
         ' Unless the server gives a numeric, non-zero reply, the cfg lists from an earlier
@@ -331,9 +331,7 @@ Public Class SyncFolder
         ' Added or Modified entry for it falls to the final branch and is dropped.
         Dim filetype As String = getFileType(actionitem)
 
-        ' Paths go into the query string with "\" replaced by "|", escaped so that a name with "&",
-        ' "#", "+" or a space arrives whole.
-        syncpath = "&memberid=" & memberid & "&localpath=" & Uri.EscapeDataString(folpath.Replace("\", "|")) & "&uniquefolder=" & uniquefolder & "&displaysyncname=" & Uri.EscapeDataString(folname)
+        syncpath = getSyncPathQuery()
         If (modeofaction = "Added" Or modeofaction = "Modified") And filetype = "file" Then
             System.Windows.Forms.Application.DoEvents()
             Try
@@ -383,6 +381,14 @@ Public Class SyncFolder
             Return ""
         End If
         Return currentuploadaction
+    End Function
+
+    ''' <summary>
+    ''' The query tail that names this sync folder in every request. Paths go in with "\" replaced by
+    ''' "|", escaped so that a name with "&", "#", "+" or a space arrives whole.
+    ''' </summary>
+    Private Function getSyncPathQuery() As String
+        Return "&memberid=" & memberid & "&localpath=" & Uri.EscapeDataString(folpath.Replace("\", "|")) & "&uniquefolder=" & uniquefolder & "&displaysyncname=" & Uri.EscapeDataString(folname)
     End Function
 
     Private Function getFileType(dpath As String)
@@ -1008,10 +1014,10 @@ Public Class SyncFolder
         Dim tobesplit
         Dim actionitem As String
         Dim syncpath, t As String
+        syncpath = getSyncPathQuery()
         For k As Integer = 0 To deleteactionlist.Items.Count - 1
             tobesplit = Split(deleteactionlist.Items.Item(k), "|")
             actionitem = tobesplit(1)
-            syncpath = "&memberid=" & memberid & "&localpath=" & Uri.EscapeDataString(folpath.Replace("\", "|")) & "&uniquefolder=" & uniquefolder & "&displaysyncname=" & Uri.EscapeDataString(folname)
             t = xHT_getResponseText(myRemoteURL & "/vb/v-" & currentversion & "/deleter_cleanup.php?filepath=" & Uri.EscapeDataString(actionitem.Replace("\", "|")) & syncpath)
         Next
     End Sub
